@@ -1,5 +1,12 @@
 Option Explicit On
 Public Class LibCalc
+    ''' <summary>
+    ''' Profile numbers: the main profile (bytes 18/125) and XMP profiles 1 (396/431) and 2
+    ''' (443/478), as GetTckNs reads them.
+    ''' </summary>
+    Public Const PLAIN As Integer = 0
+    Public Const XMP_PRO1 As Integer = 1
+    Public Const XMP_PRO2 As Integer = 2
     Private LibConvert As LibConvert
     Public Sub New()
         LibConvert = New LibConvert

@@ -1,0 +1,13 @@
+''' <summary>
+''' The values RunState.State takes. OperateSpd sets 3 after a protection read inside a run and 4
+''' on a verify mismatch, and MainForm sets its own constant 99 when the driver DLL is missing, so
+''' those three are fixed. None of them is 9, the value RunState starts with.
+''' </summary>
+Public Class LibRunState
+    Public Const READY As Integer = 0
+    Public Const RUNNING As Integer = 1
+    Public Const DEVICE_NOT_PRESENT As Integer = 2
+    Public Const PASS As Integer = 3
+    Public Const FAIL As Integer = 4
+    Public Const DLL_NOT_ACTIVE As Integer = 99
+End Class
