@@ -308,7 +308,7 @@ Public Class LibCalc
         trasNs = Int32.Parse(trasStr) * tCKAVGminNs
         Dim mtb As Int32 = Math.Floor(trasNs)
 
-        Dim mtbHex As String = Convert.ToString(Convert.ToInt32(mtb / MTB), 16)
+        Dim mtbHex As String = Convert.ToString(Convert.ToInt32(mtb / LibCalc.MTB), 16)
 
         Do While mtbHex.Length < 3
             mtbHex = "0" & mtbHex
@@ -338,7 +338,7 @@ Public Class LibCalc
 
         ' The Integer target rounds to whole nanoseconds, and the result is rounded up to whole
         ' clocks. For example, 256 MTB = 32 ns, and 32 / 0.625 = 51.2, which gives 52.
-        tRASminNs = mtb * MTB
+        tRASminNs = mtb * LibCalc.MTB
 
         If tCKAVGminNs = 0 Then
             Return "0"
@@ -572,7 +572,7 @@ Public Class LibCalc
         If isWtrs Then
             ret = TwtrStrFilter(tckAvgMinNs, twtrStr, True, spdWtrsUpperNibble)
         Else
-            ret = TwtrStrFilter(tckAvgMinNs, twtrStr, True, spdWtrsUpperNibble)
+            ret = TwtrStrFilter(tckAvgMinNs, twtrStr, False, spdTwtrUpperNibble)
         End If
 
         If ret(0) <> "" Then
