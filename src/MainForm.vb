@@ -66,6 +66,8 @@ Public Class MainForm
             HexSpdBuffer(ii) = "00"
         Next
 
+        AuthProEdition()
+
         ' In the OC edition the fields are only greyed out and made read-only. The buttons stay
         ' clickable, and each click handler checks edition itself.
         Select Case Me.edition

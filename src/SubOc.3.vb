@@ -378,7 +378,9 @@ Partial Public Class SubOc
 
     Private Sub TbTxx_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TaaTextBox0.Validating, TrcdTextBox0.Validating, TrpTextBox0.Validating, _
                                                                                                            TaaTextBox1.Validating, TrcdTextBox1.Validating, TrpTextBox1.Validating, _
-                                                                                                           TaaTextBox2.Validating, TrcdTextBox2.Validating, TrpTextBox2.Validating
+                                                                                                           TaaTextBox2.Validating, TrcdTextBox2.Validating, TrpTextBox2.Validating, _
+                                                                                                           TbTrrds0.Validating, TbTrrds1.Validating, TbTrrds2.Validating, _
+                                                                                                           TbTrrdl0.Validating, TbTrrdl1.Validating, TbTrrdl2.Validating, TbTccdl0.Validating
 
         Dim wTb As TextBox = CType(sender, TextBox)
         Dim wOffset1 As Integer = 0
@@ -546,7 +548,7 @@ Partial Public Class SubOc
 
     End Sub
 
-    Private Sub TbTrc_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TbTrc_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TbTrc0.Validating, TbTrc1.Validating, TbTrc2.Validating
 
         Dim wTb As TextBox = CType(sender, TextBox)
         Dim wOffset1 As Integer
@@ -601,7 +603,10 @@ Partial Public Class SubOc
 
     End Sub
 
-    Private Sub TbTxx2_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TbTxx2_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TbTrfc1_0.Validating, TbTrfc1_1.Validating, TbTrfc1_2.Validating, _
+                                                                                                            TbTrfc2_0.Validating, TbTrfc2_1.Validating, TbTrfc2_2.Validating, _
+                                                                                                            TbTrfc4_0.Validating, TbTrfc4_1.Validating, TbTrfc4_2.Validating, _
+                                                                                                            TbTfaw0.Validating, TbTfaw1.Validating, TbTfaw2.Validating, TbTwr0.Validating
 
         Dim wTb As TextBox = CType(sender, TextBox)
         Dim wOffset1 As Integer = 0

@@ -6,7 +6,7 @@ Partial Public Class SubOc
     ' フラグ関係
     '-------------------------------------------------------------------------------
     ' TbTwtr
-    Private Sub TbTwtr_validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub TbTwtr_validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles TbTwtrs0.Validating, TbTwtrl0.Validating
         ' Twtr_S and Twtr_L share one common SPD byte plus one byte of their own, so both go
         ' through this one handler.
         Dim tb As TextBox = DirectCast(sender, TextBox)
@@ -47,7 +47,10 @@ Partial Public Class SubOc
     End Sub
 
     'Enterの値を取得（値のセットにはすべてのValidatingが入っているため）
-    Private Sub Tb_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TaaTextBox0.Enter, TaaTextBox1.Enter, TaaTextBox2.Enter, TrcdTextBox0.Enter, TrcdTextBox1.Enter, TrcdTextBox2.Enter, TrpTextBox0.Enter, TrpTextBox1.Enter, TrpTextBox2.Enter, TbTras0.Enter, TbTras1.Enter, TbTras2.Enter
+    Private Sub Tb_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TaaTextBox0.Enter, TaaTextBox1.Enter, TaaTextBox2.Enter, TrcdTextBox0.Enter, TrcdTextBox1.Enter, TrcdTextBox2.Enter, TrpTextBox0.Enter, TrpTextBox1.Enter, TrpTextBox2.Enter, TbTras0.Enter, TbTras1.Enter, TbTras2.Enter, _
+        TbTrc0.Enter, TbTrc1.Enter, TbTrc2.Enter, TbTrfc1_0.Enter, TbTrfc1_1.Enter, TbTrfc1_2.Enter, TbTrfc2_0.Enter, TbTrfc2_1.Enter, TbTrfc2_2.Enter, _
+        TbTrfc4_0.Enter, TbTrfc4_1.Enter, TbTrfc4_2.Enter, TbTfaw0.Enter, TbTfaw1.Enter, TbTfaw2.Enter, TbTrrds0.Enter, TbTrrds1.Enter, TbTrrds2.Enter, _
+        TbTrrdl0.Enter, TbTrrdl1.Enter, TbTrrdl2.Enter, TbTccdl0.Enter, TbTwr0.Enter, TbTwtrs0.Enter, TbTwtrl0.Enter
 
         ' Validating writes every value into the SPD data, so the value to restore has to be
         ' captured before any edit, when the box gets focus.
