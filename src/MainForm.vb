@@ -2675,7 +2675,8 @@ Public Class MainForm
             currentStr = RtbExtCmdSet.Text
             ' RichTextBox keeps line breaks as LF alone, even though ShowExtCmdSet wrote CRLF.
             ' Splitting on vbLf gives one entry per command, and entry i belongs to command i.
-            splitted = Split(currentStr, vbLf)
+            ' Mono's RichTextBox keeps the CR as well, so it is dropped first.
+            splitted = Split(Replace(currentStr, vbCr, ""), vbLf)
 
             If resultCode.ToString <> ExtCmdSetArray(i)(1) Then
                 isTestPass = False
