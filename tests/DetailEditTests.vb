@@ -1,0 +1,32 @@
+''' <summary>The DETAIL window.</summary>
+Public Class DetailEditTests
+
+    <Fact>
+    Public Sub DetailShowsEveryByteFollowsTheBufferAndIsReadOnlyWithoutAKey()
+        Run(Sub()
+                Start(Module4())
+                RunSteps(Main.CbRead1)
+                Main.BtnOverall.PerformClick()
+                Dim de = Main.DetailEdit
+                Try
+                    Assert.True(WaitFor(Function() de.Visible))
+                    Assert.Equal({128, 128, 64, 64, 128}, {de.DgvBasic, de.DgvMod, de.DgvExt, de.DgvInfo, de.DgvUser}.Select(Function(g) g.Rows.Count))
+                    Assert.Equal("18", de.DgvBasic("ByteNoBasic", 18).Value)
+                    Assert.Equal("SDRAM Minimum Cycle Time (tCKAVGmin)", de.DgvBasic("FunctionBasic", 18).Value)
+                    Assert.Equal("07", de.DgvBasic("HexBasic", 18).Value)
+                    Assert.Equal("00000111", de.DgvBasic("BinBasic", 18).Value)
+                    Assert.Equal("Module Part Number (character 1 of 20)", de.DgvInfo("FunctionInfo", 9).Value)
+                    Assert.Equal("XMP ID String (0C)", de.DgvUser("FunctionUser", 0).Value)
+
+                    Main.TbPartNo.Text = "Q"
+                    Assert.Equal("51", de.DgvInfo("HexInfo", 9).Value)
+                    Assert.Equal("01010001", de.DgvInfo("BinInfo", 9).Value)
+                    Assert.Equal("Q", CStr(de.DgvInfo("AscInfo", 9).Value))
+
+                    Assert.True({de.DgvBasic, de.DgvMod, de.DgvExt, de.DgvInfo, de.DgvUser}.All(Function(g) g.ReadOnly))
+                Finally
+                    de.Close()
+                End Try
+            End Sub)
+    End Sub
+End Class
