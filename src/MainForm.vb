@@ -2821,6 +2821,10 @@ Public Class MainForm
         ' copy is running. An unrelated program with the same name also counts.
         Dim tKencheck As Integer = Process.GetProcessesByName( _
                                  Process.GetCurrentProcess.ProcessName).Length
+        ' Mono names another copy after its runtime, so such processes' command lines are read too.
+        For Each p In Process.GetProcessesByName("mono-sgen")
+            If IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(Process.GetCurrentProcess.ProcessName & ".exe") Then tKencheck += 1
+        Next
 
         If tKencheck > 1 Then
             Return True

@@ -19,6 +19,24 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub ASecondCopyClosesItself()
+        Dim info As New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SPDPGM2.exe") & """") With {
+            .UseShellExecute = False, .WorkingDirectory = Path.GetTempPath()}
+        info.EnvironmentVariables.Remove("SPD_MODULE")
+        Dim first = Diagnostics.Process.Start(info)
+        Threading.Thread.Sleep(3000)
+        Dim second = Diagnostics.Process.Start(info)
+        Try
+            Assert.True(second.WaitForExit(15000))
+            Assert.False(first.HasExited)
+        Finally
+            For Each p In {first, second}
+                If Not p.HasExited Then p.Kill()
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PassFallsBackToReadyAfterElevenTicks()
         Run(Sub()
                 Start(Module4())
