@@ -2,7 +2,7 @@
 Public Class SubOcTests
 
     Private Shared Function Bytes(ParamArray n As Integer()) As String
-        Return String.Join(" ", n.Select(Function(i) Main.HexSpdBuffer(i)))
+        Return String.Join(" ", n.Select(Function(i) Main.HexSpdBuffer(i).ToUpper()))
     End Function
 
     Private Shared Function OpenEasy() As SPDPGM2.SubOc
@@ -20,13 +20,18 @@ Public Class SubOcTests
                 Try
                     Assert.Equal("2400", oc.TbFreq0.Text)
                     Assert.Equal("17", oc.TaaTextBox0.Text)
+                    Click(oc.LblAdvanced)
+                    Type(oc.TbTwtrs0, "40", oc.TbTwtrl0)
+                    Assert.Equal("01 0B", Bytes(43, 44))
+                    Type(oc.TbTwtrl0, "3", oc.TbTwr0)
+                    Assert.Equal("01 14", Bytes(43, 45))
                     Type(oc.TbFreq0, "3200", oc.TaaTextBox0)
                     Assert.Equal("05 00", Bytes(18, 125))
                     Assert.Equal("DDR4-3200 ", Main.TabCmd1.Text.Substring(0, 10))
                     Type(oc.TaaTextBox0, "22", oc.TrcdTextBox0)
                     Assert.Equal("6E 00", Bytes(24, 123))
-
-                    Click(oc.LblAdvanced)
+                    Type(oc.TbTras0, "56", oc.TrcdTextBox0)
+                    Assert.Equal("11 18", Bytes(27, 28))
                     Type(oc.TbTrc0, "72", oc.TbTrfc1_0)
                     Assert.Equal("11 68 00", Bytes(27, 29, 120))
                     Type(oc.TbTrfc1_0, "560", oc.TbTfaw0)

@@ -4,7 +4,7 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build -nologo -v q SPDPGM2.Tests.vbproj
-runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+runner="$(dotnet msbuild -getProperty:NuGetPackageRoot SPDPGM2.Tests.vbproj)xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd bin/Debug/net48
 status=0
 mono "$runner" SPDPGM2.Tests.dll -parallel none -noshadow "$@" > results.txt 2>&1 || status=$?
