@@ -7,7 +7,7 @@ dotnet build -nologo -v q SPDPGM2.Tests.vbproj
 runner="$(dotnet msbuild -getProperty:NuGetPackageRoot SPDPGM2.Tests.vbproj)xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd bin/Debug/net48
 status=0
-mono "$runner" SPDPGM2.Tests.dll -parallel none -noshadow "$@" > results.txt 2>&1 || status=$?
+timeout 1200 mono "$runner" SPDPGM2.Tests.dll -parallel none -noshadow "$@" > results.txt 2>&1 || status=$?
 cat results.txt
 grep -q "Total: " results.txt || exit 1
 # The summary as "N passed, N failed".
