@@ -4,10 +4,7 @@ Public Class CasLatenciesTests
     <Fact>
     Public Sub CheckBoxesFollowAndWriteTheCasBytes()
         Run(Sub()
-                Start(Module4())
-                RunSteps(Main.CbRead1)
-                Main.BtnEasy.PerformClick()
-                Dim oc = Main.SubOc
+                Dim oc = SubOcTests.OpenEasy()
                 Try
                     oc.BtnCas0.PerformClick()
                     Dim cl = Main.CasLatencies

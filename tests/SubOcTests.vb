@@ -5,7 +5,7 @@ Public Class SubOcTests
         Return String.Join(" ", n.Select(Function(i) Main.HexSpdBuffer(i).ToUpper()))
     End Function
 
-    Private Shared Function OpenEasy() As SPDPGM2.SubOc
+    Friend Shared Function OpenEasy() As SPDPGM2.SubOc
         Start(Module4())
         RunSteps(Main.CbRead1)
         Main.BtnEasy.PerformClick()
