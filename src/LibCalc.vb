@@ -308,7 +308,7 @@ Public Class LibCalc
         trasNs = Int32.Parse(trasStr) * tCKAVGminNs
         Dim mtb As Int32 = Math.Floor(trasNs)
 
-        Dim mtbHex As String = Convert.ToString(Convert.ToInt32(mtb / LibCalc.MTB), 16)
+        Dim mtbHex As String = Convert.ToString(Convert.ToInt32(mtb / LibCalc.MTB), 16).ToUpper()
 
         Do While mtbHex.Length < 3
             mtbHex = "0" & mtbHex
@@ -585,7 +585,7 @@ Public Class LibCalc
         Dim twtrMTBHex As String
         ' Rounds up to whole MTB: 3 clocks at 0.833 ns is 2.499 ns, or 19.992 MTB, which becomes
         ' 20 (014).
-        twtrMTBHex = Convert.ToString(Convert.ToInt32(Math.Ceiling(twtrNs / MTB)), 16)
+        twtrMTBHex = Convert.ToString(Convert.ToInt32(Math.Ceiling(twtrNs / MTB)), 16).ToUpper()
 
         Do While twtrMTBHex.Length < 3
             twtrMTBHex = "0" & twtrMTBHex

@@ -2,7 +2,7 @@
 Public Class SubOcTests
 
     Private Shared Function Bytes(ParamArray n As Integer()) As String
-        Return String.Join(" ", n.Select(Function(i) Main.HexSpdBuffer(i).ToUpper()))
+        Return String.Join(" ", n.Select(Function(i) Main.HexSpdBuffer(i)))
     End Function
 
     Friend Shared Function OpenEasy() As SPDPGM2.SubOc
@@ -43,6 +43,8 @@ Public Class SubOcTests
                     Type(oc.TbTwtrs0, "4", oc.TbTwtrl0)
                     Assert.Equal("00 14", Bytes(43, 44))
                     Assert.NotEqual(Hex(Module4().Skip(126).Take(2)), Bytes(126, 127))
+                    Type(oc.TbTras0, "51", oc.TrcdTextBox0)
+                    Assert.Equal("10 F8", Bytes(27, 28))
 
                     Type(oc.TbTrc0, "", oc.TbTrfc1_0)
                     Assert.Equal("72", oc.TbTrc0.Text)
