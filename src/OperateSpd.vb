@@ -877,7 +877,7 @@ Public Class OperateSpd
                 LibStatus.FileName = FileName
             End Using
             MainForm.LastFileLoadType = "CSV"
-        ElseIf FileExt = ".bin" Then
+        ElseIf FileExt = ".bin" Or FileExt = ".BIN" Then
             Using fStream As New System.IO.FileStream(FileDialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
                 ' The file must be exactly 512 bytes.
                 Dim Len As Int32 = fStream.Length

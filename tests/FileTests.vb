@@ -88,6 +88,10 @@ Public Class FileTests
                 Main.TbPartNo.Text = "SOMETHING ELSE"
                 Load(csvFile)
                 Assert.Equal(Hex(Module4()), Buffer())
+                Save(Path.Combine(Folder, "UPPER.BIN"))
+                Main.TbPartNo.Text = "SOMETHING ELSE"
+                Load(Path.Combine(Folder, "UPPER.BIN"))
+                Assert.Equal(Hex(Module4()), Buffer())
             End Sub)
     End Sub
 End Class
