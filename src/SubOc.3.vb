@@ -84,7 +84,11 @@ Partial Public Class SubOc
                                                                                 TbFreq0.KeyPress, TbFreq1.KeyPress, TbFreq2.KeyPress, _
                                                                                 TaaTextBox0.KeyPress, TrcdTextBox0.KeyPress, TrpTextBox0.KeyPress, TbTras0.KeyPress, _
                                                                                 TaaTextBox1.KeyPress, TrcdTextBox1.KeyPress, TrpTextBox1.KeyPress, TbTras1.KeyPress, _
-                                                                                TaaTextBox2.KeyPress, TrcdTextBox2.KeyPress, TrpTextBox2.KeyPress, TbTras2.KeyPress
+                                                                                TaaTextBox2.KeyPress, TrcdTextBox2.KeyPress, TrpTextBox2.KeyPress, TbTras2.KeyPress, _
+                                                                                TbTrc0.KeyPress, TbTrc1.KeyPress, TbTrc2.KeyPress, TbTrfc1_0.KeyPress, TbTrfc1_1.KeyPress, TbTrfc1_2.KeyPress, _
+                                                                                TbTrfc2_0.KeyPress, TbTrfc2_1.KeyPress, TbTrfc2_2.KeyPress, TbTrfc4_0.KeyPress, TbTrfc4_1.KeyPress, TbTrfc4_2.KeyPress, _
+                                                                                TbTfaw0.KeyPress, TbTfaw1.KeyPress, TbTfaw2.KeyPress, TbTrrds0.KeyPress, TbTrrds1.KeyPress, TbTrrds2.KeyPress, _
+                                                                                TbTrrdl0.KeyPress, TbTrrdl1.KeyPress, TbTrrdl2.KeyPress, TbTccdl0.KeyPress, TbTwr0.KeyPress, TbTwtrs0.KeyPress, TbTwtrl0.KeyPress
 
         ' Only the digits 0–9 (codes 48–57) and Backspace (Chr(8)) may be typed; any other key
         ' press is discarded.
@@ -98,7 +102,11 @@ Partial Public Class SubOc
                                                                          TbFreq0.TextChanged, TbFreq1.TextChanged, TbFreq2.TextChanged, _
                                                                          TaaTextBox0.TextChanged, TrcdTextBox0.TextChanged, TrpTextBox0.TextChanged, TbTras0.TextChanged, _
                                                                          TaaTextBox1.TextChanged, TrcdTextBox1.TextChanged, TrpTextBox1.TextChanged, TbTras1.TextChanged, _
-                                                                         TaaTextBox2.TextChanged, TrcdTextBox2.TextChanged, TrpTextBox2.TextChanged, TbTras2.TextChanged
+                                                                         TaaTextBox2.TextChanged, TrcdTextBox2.TextChanged, TrpTextBox2.TextChanged, TbTras2.TextChanged, _
+                                                                         TbTrc0.TextChanged, TbTrc1.TextChanged, TbTrc2.TextChanged, TbTrfc1_0.TextChanged, TbTrfc1_1.TextChanged, TbTrfc1_2.TextChanged, _
+                                                                         TbTrfc2_0.TextChanged, TbTrfc2_1.TextChanged, TbTrfc2_2.TextChanged, TbTrfc4_0.TextChanged, TbTrfc4_1.TextChanged, TbTrfc4_2.TextChanged, _
+                                                                         TbTfaw0.TextChanged, TbTfaw1.TextChanged, TbTfaw2.TextChanged, TbTrrds0.TextChanged, TbTrrds1.TextChanged, TbTrrds2.TextChanged, _
+                                                                         TbTrrdl0.TextChanged, TbTrrdl1.TextChanged, TbTrrdl2.TextChanged, TbTccdl0.TextChanged, TbTwr0.TextChanged, TbTwtrs0.TextChanged, TbTwtrl0.TextChanged
 
         Dim wTb As TextBox = CType(sender, TextBox)
         Dim rg As New Regex("^[0-9]*$")

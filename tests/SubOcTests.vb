@@ -47,6 +47,8 @@ Public Class SubOcTests
                     Assert.Equal("10 F8", Bytes(27, 28))
 
                     Type(oc.TbTrc0, "", oc.TbTrfc1_0)
+                    Type(oc.TbTrfc1_0, "5x", oc.TbTfaw0)
+                    Assert.Equal("560", oc.TbTrfc1_0.Text)
                     Assert.Equal("72", oc.TbTrc0.Text)
                     Assert.Equal("68", Main.HexSpdBuffer(29))
                     Using d As New Dialogs("OK")
