@@ -399,8 +399,8 @@ Public Class MainForm
             If chk_rps And en_rps Then
                 is_selected = True
                 Dim rpsResult = OperateSpd.ReadProtectStatus(UPDATE_STATUS, False)
-                ' Only RPS_UNKNOWN counts as a failure. Protected and not protected both pass.
-                If rpsResult = RPS_UNKNOWN Then
+                ' RPS_UNKNOWN and a module that does not answer count as failures. Protected and not protected both pass.
+                If rpsResult = RPS_UNKNOWN Or rpsResult = DEVICE_NOT_READY Then
                     RunState.State = LibRunState.FAIL
                     Exit Sub
                 End If

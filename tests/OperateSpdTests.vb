@@ -221,7 +221,7 @@ Public Class OperateSpdTests
         Run(Sub()
                 Start(Module4())
                 Plug(New Byte(0) {})
-                For Each cb In {Main.CbCwp1, Main.CbWrite1, Main.CbVerify1, Main.CbSwp1}
+                For Each cb In {Main.CbCwp1, Main.CbWrite1, Main.CbVerify1, Main.CbSwp1, Main.CbRps1}
                     Using d As New Dialogs("OK")
                         Assert.Equal("FAIL", RunSteps(cb))
                     End Using
