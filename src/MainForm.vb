@@ -2668,43 +2668,48 @@ Public Class MainForm
         Dim splitted() As String = Nothing
         Dim rtbIndex As Integer = 0
 
-        For i = 0 To ExtCmdSetArray.Length - 1
-            'コマンドループ
-            resultCode = RunExtCmd(ExtCmdSetArray(i)(0))
+        Try
+            ' ExtCmdSetArray is Nothing when the file had no valid line, which is the
+            ' NullReferenceException caught below, as in ShowExtCmdSet.
+            For i = 0 To ExtCmdSetArray.Length - 1
+                'コマンドループ
+                resultCode = RunExtCmd(ExtCmdSetArray(i)(0))
 
-            currentStr = RtbExtCmdSet.Text
-            ' RichTextBox keeps line breaks as LF alone, even though ShowExtCmdSet wrote CRLF.
-            ' Splitting on vbLf gives one entry per command, and entry i belongs to command i.
-            ' Mono's RichTextBox keeps the CR as well, so it is dropped first.
-            splitted = Split(Replace(currentStr, vbCr, ""), vbLf)
+                currentStr = RtbExtCmdSet.Text
+                ' RichTextBox keeps line breaks as LF alone, even though ShowExtCmdSet wrote CRLF.
+                ' Splitting on vbLf gives one entry per command, and entry i belongs to command i.
+                ' Mono's RichTextBox keeps the CR as well, so it is dropped first.
+                splitted = Split(Replace(currentStr, vbCr, ""), vbLf)
 
-            If resultCode.ToString <> ExtCmdSetArray(i)(1) Then
-                isTestPass = False
-                splitted(i) = splitted(i) + "FAIL"
-            Else
-                splitted(i) = splitted(i) + "PASS"
-            End If
-
-            currentStr = ""
-            For j = 0 To splitted.Length - 1
-                If j < splitted.Length - 1 Then
-                    currentStr = currentStr & splitted(j) & vbCrLf
+                If resultCode.ToString <> ExtCmdSetArray(i)(1) Then
+                    isTestPass = False
+                    splitted(i) = splitted(i) + "FAIL"
                 Else
-                    currentStr = currentStr & splitted(j)
+                    splitted(i) = splitted(i) + "PASS"
                 End If
-                If j = i Then
-                    ' Marks the end of line i in the rebuilt text, where the caret is left after
-                    ' the latest finished command.
-                    rtbIndex = currentStr.Length
-                End If
-            Next
-            RtbExtCmdSet.Text = currentStr
-            RtbExtCmdSet.Focus()
-            RtbExtCmdSet.ScrollToCaret()
-            RtbExtCmdSet.Refresh()
-            RtbExtCmdSet.SelectionStart = rtbIndex
 
-        Next
+                currentStr = ""
+                For j = 0 To splitted.Length - 1
+                    If j < splitted.Length - 1 Then
+                        currentStr = currentStr & splitted(j) & vbCrLf
+                    Else
+                        currentStr = currentStr & splitted(j)
+                    End If
+                    If j = i Then
+                        ' Marks the end of line i in the rebuilt text, where the caret is left after
+                        ' the latest finished command.
+                        rtbIndex = currentStr.Length
+                    End If
+                Next
+                RtbExtCmdSet.Text = currentStr
+                RtbExtCmdSet.Focus()
+                RtbExtCmdSet.ScrollToCaret()
+                RtbExtCmdSet.Refresh()
+                RtbExtCmdSet.SelectionStart = rtbIndex
+
+            Next
+        Catch ex As NullReferenceException
+        End Try
 
         'ループ完了後 true ならPASS, false ならFAIL を返す
         If isTestPass Then

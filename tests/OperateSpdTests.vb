@@ -235,6 +235,15 @@ Public Class OperateSpdTests
         Run(Sub()
                 Start(Module4())
                 Quit()
+                File.WriteAllLines("command_set.txt", {"read:1", "READ=1"})
+                Try
+                    Start(Module4())
+                Finally
+                    File.Delete("command_set.txt")
+                End Try
+                RunSteps()
+                Assert.True(Main.Visible)
+                Quit()
                 File.WriteAllLines("command_set.txt", {"READ:1", "RPS:2", "BOGUS:1", "WRITE:3", "VERIFY:1", "CWP:0", "no colon"})
                 Try
                     Start(Module4())
