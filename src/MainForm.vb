@@ -141,16 +141,14 @@ Public Class MainForm
     ' 起動時の処理セクション
     Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
 
+        ' The state display is attached before the probe, so DLL_NOT_ACTIVE below shows NOT READY
+        ' and keeps the Run button disabled.
+        AddHandler RunState.PropertyChanged, AddressOf RunState_PropertyChanged
         Try
             ' Opening and closing device 0 here is a probe. If the FTDI DLL is missing,
             ' DllNotFoundException is thrown now rather than later in the worker.
             FtdiNative.FT_Open(0, FtdiNative.ftHandle)
             FtdiNative.FT_Close(FtdiNative.ftHandle)
-            ' The state display and the background worker are started only when the probe
-            ' succeeds.
-            AddHandler RunState.PropertyChanged, AddressOf RunState_PropertyChanged
-            BackgroundWorker1.WorkerReportsProgress = True
-            BackgroundWorker1.RunWorkerAsync()
         Catch ex As DllNotFoundException
             ' No closes the form; Yes keeps it open with the state set to DLL_NOT_ACTIVE.
             If MessageBox.Show(Messages.GetError(DLL_NOT_ACTIVE) & Messages.GetInfo(2008) & vbCrLf & Messages.GetInfo(2009), "SPD PROGRAMMER 2", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = DialogResult.No Then
@@ -159,6 +157,9 @@ Public Class MainForm
             End If
             RunState.State = DLL_NOT_ACTIVE
         End Try
+        ' The worker runs either way. In DLL_NOT_ACTIVE it waits for the DLL to become loadable.
+        BackgroundWorker1.WorkerReportsProgress = True
+        BackgroundWorker1.RunWorkerAsync()
 
         ' These handlers are attached only after Load, so the default texts set during start-up
         ' never reach HexSpdTmp.

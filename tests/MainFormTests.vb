@@ -37,6 +37,30 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub WithoutTheLibraryYesLeavesNotReadyAndKeepsWatching()
+        ' A copy of the program without the adapter library, started in a domain of its own.
+        Dim dir = Path.Combine(Path.GetTempPath(), "spdpgm2-nolib-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll").Concat({Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SPDPGM2.exe")})
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
+        Next
+        Dim domain = AppDomain.CreateDomain("nolib", Nothing, New AppDomainSetup With {.ApplicationBase = dir})
+        domain.DoCallBack(AddressOf StartWithoutTheLibrary)
+        Assert.Equal("NOT READY False True", domain.GetData("seen"))
+    End Sub
+
+    Private Shared Sub StartWithoutTheLibrary()
+        Run(Sub()
+                Using d As New Dialogs("Yes")
+                    Main.Show()
+                    Assert.True(WaitFor(Function() d.Saw("ftd2xx.dll Not Found.")))
+                End Using
+                Pump(1500)
+                AppDomain.CurrentDomain.SetData("seen", Main.TbRunState.Text & " " & Main.BtnRun1.Enabled & " " & Main.BackgroundWorker1.IsBusy)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PassFallsBackToReadyAfterElevenTicks()
         Run(Sub()
                 Start(Module4())
