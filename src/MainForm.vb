@@ -44,6 +44,7 @@ Public Class MainForm
     Private Const CWP_DONE As Integer = 31
     Private Const SWP_DONE As Integer = 30
     Private PassCount As Integer = 1 ' for BackgroundWorker1 state machine
+    Private IsLastStateChecked As Boolean = False ' set once CheckLastState has run in MainForm_Shown
     Private Const FTB As Decimal = 0.001D
     Private Const MTB As Decimal = 0.125D
 
@@ -171,6 +172,7 @@ Public Class MainForm
 
         ' Restored check boxes stay in place, but Run ignores them while scripted mode is on.
         CheckLastState()
+        IsLastStateChecked = True
         ' The file is looked up in the working directory. When it exists, RUN executes its
         ' commands instead of the check boxes.
         If System.IO.File.Exists("command_set.txt") Then
@@ -185,7 +187,9 @@ Public Class MainForm
     End Sub
 
     Private Sub MainForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        SetLastState(1)
+        ' A window closed before CheckLastState ran (a second copy, or No to the DLL dialog) holds
+        ' only the designer defaults, so the saved file is left as it is.
+        If IsLastStateChecked Then SetLastState(1)
     End Sub
 
 #End Region
