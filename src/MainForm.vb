@@ -426,7 +426,8 @@ Public Class MainForm
             ElseIf chk_read And Not chk_rps Then
             ElseIf Not chk_read And chk_rps Then
             Else
-                Dim i As Integer = CInt(tb_counter.Text) + 1
+                ' Val reads an emptied counter box as 0.
+                Dim i As Integer = CInt(Val(tb_counter.Text)) + 1
                 tb_counter.Text = i
             End If
 
@@ -546,7 +547,7 @@ Public Class MainForm
         ' COUNTERをカウントアップ
 
         Dim ctr As String = TbCounter1.Text
-        Dim i As Integer = ctr + 1
+        Dim i As Integer = Val(ctr) + 1 ' Val reads an empty box as 0
 
         ' The limit matches the nine-digit MaxLength of TbCounter1.
         If i > 999999999 Then
@@ -575,7 +576,7 @@ Public Class MainForm
         ' COUNTERをカウントダウン
 
         Dim ctr As String = TbCounter1.Text
-        Dim i As Integer = ctr - 1
+        Dim i As Integer = Val(ctr) - 1
 
         ' The counter stops at 0 instead of going negative.
         If i < 0 Then

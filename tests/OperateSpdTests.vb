@@ -58,6 +58,9 @@ Public Class OperateSpdTests
                 Assert.Equal("00000003", Main.TbSerialNo.Text)
                 Assert.Equal("8", Main.TbCounter1.Text)
                 Assert.EndsWith("[WRITE] Writing finished.", Main.RtbDeviceStatus.Text)
+                Main.TbCounter1.Text = ""
+                Assert.Equal("PASS", RunSteps(Main.CbWrite1))
+                Assert.Equal("1", Main.TbCounter1.Text)
             End Sub)
     End Sub
 
