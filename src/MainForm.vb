@@ -45,6 +45,7 @@ Public Class MainForm
     Private Const SWP_DONE As Integer = 30
     Private PassCount As Integer = 1 ' for BackgroundWorker1 state machine
     Private IsLastStateChecked As Boolean = False ' set once CheckLastState has run in MainForm_Shown
+    Private UpdateSpdDepth As Integer = 0 ' UpdateSpd calls under way, nested through the boxes' TextChanged
     Private Const FTB As Decimal = 0.001D
     Private Const MTB As Decimal = 0.125D
 
@@ -1186,6 +1187,7 @@ Public Class MainForm
     Public Sub UpdateSpd(Optional stopCrc As Boolean = False)
 
         Dim i As Integer
+        UpdateSpdDepth += 1
 
         ' 詳細編集のコントロールイベントを一時的に停止(無駄な処理を省きたいため)
         If Not IsNothing(DetailEdit) Then
@@ -1414,8 +1416,10 @@ Public Class MainForm
         End If
 
         ' This re-attaches exactly what was removed at the top, so the two lists must stay the
-        ' same.
-        If Not IsNothing(DetailEdit) Then
+        ' same. Only the outermost call does it: a call nested through a box's TextChanged would
+        ' otherwise attach them while the outer call still writes the grids, and then once more.
+        UpdateSpdDepth -= 1
+        If Not IsNothing(DetailEdit) AndAlso UpdateSpdDepth = 0 Then
             If (DetailEdit.IsDisposed = False) Then
                 ' コントロールイベントを再起動
                 AddHandler DetailEdit.DgvBasic.CellValueChanged, AddressOf DetailEdit.Dgv_CellValueChanged

@@ -24,6 +24,16 @@ Public Class DetailEditTests
                     Assert.Equal("Q", CStr(de.DgvInfo("AscInfo", 9).Value))
 
                     Assert.True({de.DgvBasic, de.DgvMod, de.DgvExt, de.DgvInfo, de.DgvUser}.All(Function(g) g.ReadOnly))
+
+                    ' A new year code comes back into UpdateSpd through its box; the grids keep one edit handler.
+                    Dim image = Module4()
+                    image(323) = &H21
+                    Plug(image)
+                    RunSteps(Main.CbRead1)
+                    Assert.Equal("21", de.DgvInfo("HexInfo", 3).Value)
+                    Dim key = GetType(DataGridView).GetField("CellValueChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+                    Dim events = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(de.DgvBasic), System.ComponentModel.EventHandlerList)
+                    Assert.Equal(1, events(key).GetInvocationList().Length)
                 Finally
                     de.Close()
                 End Try
