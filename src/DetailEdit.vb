@@ -408,6 +408,8 @@ Public Class DetailEdit
     Public Sub Dgv_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) _
         Handles DgvBasic.CellFormatting, DgvMod.CellFormatting, DgvExt.CellFormatting, DgvInfo.CellFormatting, DgvUser.CellFormatting
 
+        ' Header cells (row or column index -1) have no value to pad.
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         Dim dgv As DataGridView = CType(sender, DataGridView)
         Dim cellVal As String = dgv.Item(e.ColumnIndex, e.RowIndex).Value
         ' An empty cell is treated as "" so the padding loops below can run.
