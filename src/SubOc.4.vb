@@ -158,8 +158,9 @@ Partial Public Class SubOc
         End If
 
         If MainForm.CasLatencies.ProfileNo <> pNo Then
-            ' Only the shared reference is replaced here, and nothing in this handler closes the
-            ' window for the other profile.
+            ' The window for the other profile is closed before the shared reference is replaced,
+            ' since UpdateSpd refreshes only the window it references.
+            MainForm.CasLatencies.Close()
             MainForm.CasLatencies = New CasLatencies
             MainForm.CasLatencies.ProfileNo = pNo
             MainForm.CasLatencies.Show()
