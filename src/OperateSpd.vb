@@ -1026,6 +1026,11 @@ Public Class OperateSpd
         Dim ArrayData(255, 1) As Byte
         If Not isBytBuffer Then
             ArrayData = MainForm.BytSPD
+        Else
+            ' The buffer is HexSpdBuffer, entry I = C * 256 + R as in Buf2BytSPD.
+            For I As Int32 = 0 To 511
+                ArrayData(I Mod 256, I \ 256) = Convert.ToByte(MainForm.HexSpdBuffer(I), 16)
+            Next
         End If
 
         Dim R, C As Int32
