@@ -2537,6 +2537,7 @@ Public Class MainForm
             Catch ex As Exception
             End Try
         Loop
+        stReader.Close()
 
     End Sub
 
