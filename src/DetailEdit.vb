@@ -439,8 +439,10 @@ Public Class DetailEdit
                 Loop
                 ' The padded text goes back into the cell Value, not only into the displayed text.
                 ' For example, "101" is stored as "00000101". On a Hex column this write raises
-                ' CellValueChanged again, which puts the padded value into the buffer.
-                dgv.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = cellVal
+                ' CellValueChanged again, which puts the padded value into the buffer. An unchanged value
+                ' is not written again: each write repaints the cell and so formats it once more, and
+                ' under Mono, which raises CellValueChanged even for an equal value, that never ends.
+                If cellVal <> dgv.Item(e.ColumnIndex, e.RowIndex).Value Then dgv.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = cellVal
             Case "hex"
                 'Editモード中でもフォーマットできるように
                 Do Until cellVal.Length >= 2
@@ -448,7 +450,7 @@ Public Class DetailEdit
                 Loop
                 ' Lower case is accepted on input and uppercased here, so "f" is stored as "0F".
                 cellVal = cellVal.ToUpper()
-                dgv.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = cellVal
+                If cellVal <> dgv.Item(e.ColumnIndex, e.RowIndex).Value Then dgv.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = cellVal
         End Select
     End Sub
 End Class

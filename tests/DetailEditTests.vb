@@ -25,6 +25,17 @@ Public Class DetailEditTests
 
                     Assert.True({de.DgvBasic, de.DgvMod, de.DgvExt, de.DgvInfo, de.DgvUser}.All(Function(g) g.ReadOnly))
 
+                    ' Painting changes no cell, so the window settles.
+                    Dim changes = 0
+                    Dim count As DataGridViewCellEventHandler = Sub()
+                                                                    changes += 1
+                                                                    de.Hide() ' ends a repaint loop, so the check fails at once
+                                                                End Sub
+                    AddHandler de.DgvBasic.CellValueChanged, count
+                    Pump(300)
+                    RemoveHandler de.DgvBasic.CellValueChanged, count
+                    Assert.Equal(0, changes)
+
                     ' A new year code comes back into UpdateSpd through its box; the grids keep one edit handler.
                     Dim image = Module4()
                     image(323) = &H21
