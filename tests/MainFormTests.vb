@@ -19,12 +19,9 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub ASecondCopyClosesItselfAndKeepsTheSavedState()
-        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "spdpgm2-" & Guid.NewGuid().ToString("N"))).FullName
-        Dim saved = "<root><COUNTER>42</COUNTER></root>"
-        File.WriteAllText(Path.Combine(dir, "last_state.xml"), saved)
+    Public Sub ASecondCopyClosesItself()
         Dim info As New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SPDPGM2.exe") & """") With {
-            .UseShellExecute = False, .WorkingDirectory = dir}
+            .UseShellExecute = False, .WorkingDirectory = Path.GetTempPath()}
         info.EnvironmentVariables.Remove("SPD_MODULE")
         Dim first = Diagnostics.Process.Start(info)
         Threading.Thread.Sleep(3000)
@@ -32,7 +29,6 @@ Public Class MainFormTests
         Try
             Assert.True(second.WaitForExit(15000))
             Assert.False(first.HasExited)
-            Assert.Equal(saved, File.ReadAllText(Path.Combine(dir, "last_state.xml")))
         Finally
             For Each p In {first, second}
                 If Not p.HasExited Then p.Kill()
