@@ -1343,17 +1343,17 @@ Public Class MainForm
                 SubOc.TbFreq1.Text = LibCalc.Hex2FreqStr(HexSpdBuffer(396), HexSpdBuffer(431))
                 SubOc.TbFreq2.Text = LibCalc.Hex2FreqStr(HexSpdBuffer(443), HexSpdBuffer(478))
 
-                SubOc.TaaTextBox0.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(24), HexSpdBuffer(123), LibCalc.PLAIN, "tAA")
-                SubOc.TaaTextBox1.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(401), HexSpdBuffer(430), LibCalc.XMP_PRO1, "tAA")
-                SubOc.TaaTextBox2.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(448), HexSpdBuffer(477), LibCalc.XMP_PRO2, "tAA")
+                SubOc.TbTaa0.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(24), HexSpdBuffer(123), LibCalc.PLAIN, "tAA")
+                SubOc.TbTaa1.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(401), HexSpdBuffer(430), LibCalc.XMP_PRO1, "tAA")
+                SubOc.TbTaa2.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(448), HexSpdBuffer(477), LibCalc.XMP_PRO2, "tAA")
 
-                SubOc.TrcdTextBox0.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(25), HexSpdBuffer(122), LibCalc.PLAIN, "tRCD")
-                SubOc.TrcdTextBox1.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(402), HexSpdBuffer(429), LibCalc.XMP_PRO1, "tRCD")
-                SubOc.TrcdTextBox2.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(449), HexSpdBuffer(476), LibCalc.XMP_PRO2, "tRCD")
+                SubOc.TbTrcd0.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(25), HexSpdBuffer(122), LibCalc.PLAIN, "tRCD")
+                SubOc.TbTrcd1.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(402), HexSpdBuffer(429), LibCalc.XMP_PRO1, "tRCD")
+                SubOc.TbTrcd2.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(449), HexSpdBuffer(476), LibCalc.XMP_PRO2, "tRCD")
 
-                SubOc.TrpTextBox0.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(26), HexSpdBuffer(121), LibCalc.PLAIN, "tRP")
-                SubOc.TrpTextBox1.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(403), HexSpdBuffer(428), LibCalc.XMP_PRO1, "tRP")
-                SubOc.TrpTextBox2.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(450), HexSpdBuffer(475), LibCalc.XMP_PRO2, "tRP")
+                SubOc.TbTrp0.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(26), HexSpdBuffer(121), LibCalc.PLAIN, "tRP")
+                SubOc.TbTrp1.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(403), HexSpdBuffer(428), LibCalc.XMP_PRO1, "tRP")
+                SubOc.TbTrp2.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(450), HexSpdBuffer(475), LibCalc.XMP_PRO2, "tRP")
 
                 SubOc.TbTras0.Text = LibCalc.Hex2TrasStr(HexSpdBuffer(27), HexSpdBuffer(28), LibCalc.PLAIN)
                 SubOc.TbTras1.Text = LibCalc.Hex2TrasStr(HexSpdBuffer(404), HexSpdBuffer(405), LibCalc.XMP_PRO1)
@@ -1443,7 +1443,7 @@ Public Class MainForm
         Dim tbVdd As TextBox
 
         If byteNo = 393 Then
-            tbVdd = SubOc.VddTextBox1
+            tbVdd = SubOc.TbVdd1
         Else
             tbVdd = SubOc.TbVdd2
         End If
@@ -1590,7 +1590,7 @@ Public Class MainForm
         Else
             ' pass
         End If
-        SubOc.DpcComboBox1.Text = sVal
+        SubOc.CbDpc1.Text = sVal
 
         iVal = Convert.ToInt32(Mid(binVal, 3, 2), 2) + 1
         sVal = iVal.ToString
@@ -1599,7 +1599,7 @@ Public Class MainForm
         Else
             ' pass
         End If
-        SubOc.DpcComboBox2.Text = sVal
+        SubOc.CbDpc2.Text = sVal
 
     End Sub
 
@@ -1618,21 +1618,21 @@ Public Class MainForm
             SubOc.BtnCopy1.Enabled = False
             SubOc.BtnCopy2.Enabled = False
 
-            SubOc.DpcComboBox1.Enabled = False
-            SubOc.DpcComboBox2.Enabled = False
+            SubOc.CbDpc1.Enabled = False
+            SubOc.CbDpc2.Enabled = False
 
             SubOc.TbFreq1.Enabled = False
             SubOc.TbFreq2.Enabled = False
-            SubOc.TaaTextBox1.Enabled = False
-            SubOc.TaaTextBox2.Enabled = False
-            SubOc.TrcdTextBox1.Enabled = False
-            SubOc.TrcdTextBox2.Enabled = False
-            SubOc.TrpTextBox1.Enabled = False
-            SubOc.TrpTextBox2.Enabled = False
+            SubOc.TbTaa1.Enabled = False
+            SubOc.TbTaa2.Enabled = False
+            SubOc.TbTrcd1.Enabled = False
+            SubOc.TbTrcd2.Enabled = False
+            SubOc.TbTrp1.Enabled = False
+            SubOc.TbTrp2.Enabled = False
             SubOc.TbTras1.Enabled = False
             SubOc.TbTras2.Enabled = False
 
-            SubOc.VddTextBox1.Enabled = False
+            SubOc.TbVdd1.Enabled = False
             SubOc.TbVdd2.Enabled = False
 
             SubOc.BtnCas1.Enabled = False
@@ -1656,14 +1656,14 @@ Public Class MainForm
         ElseIf xmpPro1Enabled = True Then
 
             SubOc.BtnCopy1.Enabled = True
-            SubOc.DpcComboBox1.Enabled = True
+            SubOc.CbDpc1.Enabled = True
             SubOc.TbFreq1.Enabled = True
-            SubOc.TaaTextBox1.Enabled = True
-            SubOc.TrcdTextBox1.Enabled = True
-            SubOc.TrpTextBox1.Enabled = True
+            SubOc.TbTaa1.Enabled = True
+            SubOc.TbTrcd1.Enabled = True
+            SubOc.TbTrp1.Enabled = True
             SubOc.TbTras1.Enabled = True
 
-            SubOc.VddTextBox1.Enabled = True
+            SubOc.TbVdd1.Enabled = True
 
             SubOc.BtnCas1.Enabled = True
 
@@ -1678,11 +1678,11 @@ Public Class MainForm
             If xmpPro2Enabled = True Then
 
                 SubOc.BtnCopy2.Enabled = True
-                SubOc.DpcComboBox2.Enabled = True
+                SubOc.CbDpc2.Enabled = True
                 SubOc.TbFreq2.Enabled = True
-                SubOc.TaaTextBox2.Enabled = True
-                SubOc.TrcdTextBox2.Enabled = True
-                SubOc.TrpTextBox2.Enabled = True
+                SubOc.TbTaa2.Enabled = True
+                SubOc.TbTrcd2.Enabled = True
+                SubOc.TbTrp2.Enabled = True
                 SubOc.TbTras2.Enabled = True
 
                 SubOc.TbVdd2.Enabled = True
@@ -1700,11 +1700,11 @@ Public Class MainForm
             Else
 
                 SubOc.BtnCopy2.Enabled = False
-                SubOc.DpcComboBox2.Enabled = False
+                SubOc.CbDpc2.Enabled = False
                 SubOc.TbFreq2.Enabled = False
-                SubOc.TaaTextBox2.Enabled = False
-                SubOc.TrcdTextBox2.Enabled = False
-                SubOc.TrpTextBox2.Enabled = False
+                SubOc.TbTaa2.Enabled = False
+                SubOc.TbTrcd2.Enabled = False
+                SubOc.TbTrp2.Enabled = False
                 SubOc.TbTras2.Enabled = False
 
                 SubOc.TbVdd2.Enabled = False

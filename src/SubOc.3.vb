@@ -80,11 +80,11 @@ Partial Public Class SubOc
 
     End Sub
 
-    Private Sub Tb_KeyPress(sender As Object, e As KeyPressEventArgs) Handles VddTextBox1.KeyPress, TbVdd2.KeyPress, _
+    Private Sub Tb_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TbVdd1.KeyPress, TbVdd2.KeyPress, _
                                                                                 TbFreq0.KeyPress, TbFreq1.KeyPress, TbFreq2.KeyPress, _
-                                                                                TaaTextBox0.KeyPress, TrcdTextBox0.KeyPress, TrpTextBox0.KeyPress, TbTras0.KeyPress, _
-                                                                                TaaTextBox1.KeyPress, TrcdTextBox1.KeyPress, TrpTextBox1.KeyPress, TbTras1.KeyPress, _
-                                                                                TaaTextBox2.KeyPress, TrcdTextBox2.KeyPress, TrpTextBox2.KeyPress, TbTras2.KeyPress, _
+                                                                                TbTaa0.KeyPress, TbTrcd0.KeyPress, TbTrp0.KeyPress, TbTras0.KeyPress, _
+                                                                                TbTaa1.KeyPress, TbTrcd1.KeyPress, TbTrp1.KeyPress, TbTras1.KeyPress, _
+                                                                                TbTaa2.KeyPress, TbTrcd2.KeyPress, TbTrp2.KeyPress, TbTras2.KeyPress, _
                                                                                 TbTrc0.KeyPress, TbTrc1.KeyPress, TbTrc2.KeyPress, TbTrfc1_0.KeyPress, TbTrfc1_1.KeyPress, TbTrfc1_2.KeyPress, _
                                                                                 TbTrfc2_0.KeyPress, TbTrfc2_1.KeyPress, TbTrfc2_2.KeyPress, TbTrfc4_0.KeyPress, TbTrfc4_1.KeyPress, TbTrfc4_2.KeyPress, _
                                                                                 TbTfaw0.KeyPress, TbTfaw1.KeyPress, TbTfaw2.KeyPress, TbTrrds0.KeyPress, TbTrrds1.KeyPress, TbTrrds2.KeyPress, _
@@ -98,11 +98,11 @@ Partial Public Class SubOc
 
     End Sub
 
-    Private Sub Tb_TextChanged(sender As Object, e As EventArgs) Handles VddTextBox1.TextChanged, TbVdd2.TextChanged, _
+    Private Sub Tb_TextChanged(sender As Object, e As EventArgs) Handles TbVdd1.TextChanged, TbVdd2.TextChanged, _
                                                                          TbFreq0.TextChanged, TbFreq1.TextChanged, TbFreq2.TextChanged, _
-                                                                         TaaTextBox0.TextChanged, TrcdTextBox0.TextChanged, TrpTextBox0.TextChanged, TbTras0.TextChanged, _
-                                                                         TaaTextBox1.TextChanged, TrcdTextBox1.TextChanged, TrpTextBox1.TextChanged, TbTras1.TextChanged, _
-                                                                         TaaTextBox2.TextChanged, TrcdTextBox2.TextChanged, TrpTextBox2.TextChanged, TbTras2.TextChanged, _
+                                                                         TbTaa0.TextChanged, TbTrcd0.TextChanged, TbTrp0.TextChanged, TbTras0.TextChanged, _
+                                                                         TbTaa1.TextChanged, TbTrcd1.TextChanged, TbTrp1.TextChanged, TbTras1.TextChanged, _
+                                                                         TbTaa2.TextChanged, TbTrcd2.TextChanged, TbTrp2.TextChanged, TbTras2.TextChanged, _
                                                                          TbTrc0.TextChanged, TbTrc1.TextChanged, TbTrc2.TextChanged, TbTrfc1_0.TextChanged, TbTrfc1_1.TextChanged, TbTrfc1_2.TextChanged, _
                                                                          TbTrfc2_0.TextChanged, TbTrfc2_1.TextChanged, TbTrfc2_2.TextChanged, TbTrfc4_0.TextChanged, TbTrfc4_1.TextChanged, TbTrfc4_2.TextChanged, _
                                                                          TbTfaw0.TextChanged, TbTfaw1.TextChanged, TbTfaw2.TextChanged, TbTrrds0.TextChanged, TbTrrds1.TextChanged, TbTrrds2.TextChanged, _
@@ -215,19 +215,19 @@ Partial Public Class SubOc
 
     End Sub
 
-    Private Sub CbDpc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DpcComboBox1.SelectedIndexChanged, DpcComboBox2.SelectedIndexChanged
+    Private Sub CbDpc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbDpc1.SelectedIndexChanged, CbDpc2.SelectedIndexChanged
         Dim wCb As ComboBox = CType(sender, ComboBox)
         Dim CBinWk As String = LibConvert.Hex2Bin(MainForm.HexSpdBuffer(386))
         Dim CBinWk0 As String = ""
         Dim CBinWk1 As String = ""
-        If wCb Is DpcComboBox1 Then
+        If wCb Is CbDpc1 Then
             ' Byte 386 also holds a two-bit field per profile: profile 1 uses characters 5–6 and
             ' profile 2 uses characters 3–4. The enable flags in 7–8 are carried over unchanged.
-            ' Example: "00000011" with DpcComboBox1 at "3" becomes "0000" & "10" & "11" =
+            ' Example: "00000011" with CbDpc1 at "3" becomes "0000" & "10" & "11" =
             ' "00001011".
             CBinWk0 = Mid(CBinWk, 1, 4)
             CBinWk1 = Mid(CBinWk, 7, 2)
-        ElseIf wCb Is DpcComboBox2 Then
+        ElseIf wCb Is CbDpc2 Then
             CBinWk0 = Mid(CBinWk, 1, 2)
             CBinWk1 = Mid(CBinWk, 5, 4)
         End If
@@ -251,14 +251,14 @@ Partial Public Class SubOc
         MainForm.XmpControls()
     End Sub
 
-    Private Sub TbVdd_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles VddTextBox1.Validating, TbVdd2.Validating
+    Private Sub TbVdd_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TbVdd1.Validating, TbVdd2.Validating
 
         Dim wTb As TextBox = CType(sender, TextBox)
         Dim wStr As String = wTb.Text
         Dim wOffset As Integer = 0
         Dim wBfVal As String = Nothing
 
-        If wTb Is VddTextBox1 Then
+        If wTb Is TbVdd1 Then
             wOffset = 393
             wBfVal = bfValVdd1
         ElseIf wTb Is TbVdd2 Then
@@ -300,14 +300,14 @@ Partial Public Class SubOc
     ''' <summary>
     ''' Saves the text on entry so that Validating can put it back when the box is left empty.
     ''' </summary>
-    Private Sub TbVdd_Enter(sender As Object, e As EventArgs) Handles VddTextBox1.Enter, TbVdd2.Enter
+    Private Sub TbVdd_Enter(sender As Object, e As EventArgs) Handles TbVdd1.Enter, TbVdd2.Enter
 
         Dim wTb As TextBox
 
         wTb = CType(sender, TextBox)
 
         Select Case True
-            Case wTb Is VddTextBox1
+            Case wTb Is TbVdd1
                 bfValVdd1 = wTb.Text
             Case wTb Is TbVdd2
                 bfValVdd2 = wTb.Text
@@ -384,9 +384,9 @@ Partial Public Class SubOc
 
     End Sub
 
-    Private Sub TbTxx_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TaaTextBox0.Validating, TrcdTextBox0.Validating, TrpTextBox0.Validating, _
-                                                                                                           TaaTextBox1.Validating, TrcdTextBox1.Validating, TrpTextBox1.Validating, _
-                                                                                                           TaaTextBox2.Validating, TrcdTextBox2.Validating, TrpTextBox2.Validating, _
+    Private Sub TbTxx_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TbTaa0.Validating, TbTrcd0.Validating, TbTrp0.Validating, _
+                                                                                                           TbTaa1.Validating, TbTrcd1.Validating, TbTrp1.Validating, _
+                                                                                                           TbTaa2.Validating, TbTrcd2.Validating, TbTrp2.Validating, _
                                                                                                            TbTrrds0.Validating, TbTrrds1.Validating, TbTrrds2.Validating, _
                                                                                                            TbTrrdl0.Validating, TbTrrdl1.Validating, TbTrrdl2.Validating, TbTccdl0.Validating
 
@@ -413,47 +413,47 @@ Partial Public Class SubOc
         ' wOffset1 lies in 24–40, 401–416 or 448–463 and wOffset2 in 117–123, 425–430 or 472–477,
         ' matching the copy mapping in BtnCopy_Click.
         Select Case True
-            Case wTb Is TaaTextBox0
+            Case wTb Is TbTaa0
                 wOffset1 = 24
                 wOffset2 = 123
                 wBfVal = bfValTaa0
                 wStrClass = "tAA"
-            Case wTb Is TaaTextBox1
+            Case wTb Is TbTaa1
                 wOffset1 = 401
                 wOffset2 = 430
                 wBfVal = bfValTaa1
                 wStrClass = "tAA"
-            Case wTb Is TaaTextBox2
+            Case wTb Is TbTaa2
                 wOffset1 = 448
                 wOffset2 = 477
                 wBfVal = bfValTaa2
                 wStrClass = "tAA"
-            Case wTb Is TrcdTextBox0
+            Case wTb Is TbTrcd0
                 wOffset1 = 25
                 wOffset2 = 122
                 wBfVal = bfValTrcd0
                 wStrClass = "tRCD"
-            Case wTb Is TrcdTextBox1
+            Case wTb Is TbTrcd1
                 wOffset1 = 402
                 wOffset2 = 429
                 wBfVal = bfValTrcd1
                 wStrClass = "tRCD"
-            Case wTb Is TrcdTextBox2
+            Case wTb Is TbTrcd2
                 wOffset1 = 449
                 wOffset2 = 476
                 wBfVal = bfValTrcd2
                 wStrClass = "tRCD"
-            Case wTb Is TrpTextBox0
+            Case wTb Is TbTrp0
                 wOffset1 = 26
                 wOffset2 = 121
                 wBfVal = bfValTrp0
                 wStrClass = "tRP"
-            Case wTb Is TrpTextBox1
+            Case wTb Is TbTrp1
                 wOffset1 = 403
                 wOffset2 = 428
                 wBfVal = bfValTrp1
                 wStrClass = "tRP"
-            Case wTb Is TrpTextBox2
+            Case wTb Is TbTrp2
                 wOffset1 = 450
                 wOffset2 = 475
                 wBfVal = bfValTrp2

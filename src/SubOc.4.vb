@@ -47,7 +47,7 @@ Partial Public Class SubOc
     End Sub
 
     'Enterの値を取得（値のセットにはすべてのValidatingが入っているため）
-    Private Sub Tb_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TaaTextBox0.Enter, TaaTextBox1.Enter, TaaTextBox2.Enter, TrcdTextBox0.Enter, TrcdTextBox1.Enter, TrcdTextBox2.Enter, TrpTextBox0.Enter, TrpTextBox1.Enter, TrpTextBox2.Enter, TbTras0.Enter, TbTras1.Enter, TbTras2.Enter, _
+    Private Sub Tb_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TbTaa0.Enter, TbTaa1.Enter, TbTaa2.Enter, TbTrcd0.Enter, TbTrcd1.Enter, TbTrcd2.Enter, TbTrp0.Enter, TbTrp1.Enter, TbTrp2.Enter, TbTras0.Enter, TbTras1.Enter, TbTras2.Enter, _
         TbTrc0.Enter, TbTrc1.Enter, TbTrc2.Enter, TbTrfc1_0.Enter, TbTrfc1_1.Enter, TbTrfc1_2.Enter, TbTrfc2_0.Enter, TbTrfc2_1.Enter, TbTrfc2_2.Enter, _
         TbTrfc4_0.Enter, TbTrfc4_1.Enter, TbTrfc4_2.Enter, TbTfaw0.Enter, TbTfaw1.Enter, TbTfaw2.Enter, TbTrrds0.Enter, TbTrrds1.Enter, TbTrrds2.Enter, _
         TbTrrdl0.Enter, TbTrrdl1.Enter, TbTrrdl2.Enter, TbTccdl0.Enter, TbTwr0.Enter, TbTwtrs0.Enter, TbTwtrl0.Enter
@@ -59,23 +59,23 @@ Partial Public Class SubOc
         ' is the one that runs.
         Dim b As Boolean = True
         Select Case b
-            Case tb Is TaaTextBox0
+            Case tb Is TbTaa0
                 bfValTaa0 = tb.Text
-            Case tb Is TaaTextBox1
+            Case tb Is TbTaa1
                 bfValTaa1 = tb.Text
-            Case tb Is TaaTextBox2
+            Case tb Is TbTaa2
                 bfValTaa2 = tb.Text
-            Case tb Is TrcdTextBox0
+            Case tb Is TbTrcd0
                 bfValTrcd0 = tb.Text
-            Case tb Is TrcdTextBox1
+            Case tb Is TbTrcd1
                 bfValTrcd1 = tb.Text
-            Case tb Is TrcdTextBox2
+            Case tb Is TbTrcd2
                 bfValTrcd2 = tb.Text
-            Case tb Is TrpTextBox0
+            Case tb Is TbTrp0
                 bfValTrp0 = tb.Text
-            Case tb Is TrpTextBox1
+            Case tb Is TbTrp1
                 bfValTrp1 = tb.Text
-            Case tb Is TrpTextBox2
+            Case tb Is TbTrp2
                 bfValTrp2 = tb.Text
             Case tb Is TbTras0
                 bfValTras0 = tb.Text
@@ -274,13 +274,13 @@ Partial Public Class SubOc
             TbTwtrl0.TabIndex = 16
             CbEnabled1.TabIndex = 17
             BtnCopy1.TabIndex = 18
-            DpcComboBox1.TabIndex = 19
-            VddTextBox1.TabIndex = 20
+            CbDpc1.TabIndex = 19
+            TbVdd1.TabIndex = 20
             TbFreq1.TabIndex = 21
             BtnCas1.TabIndex = 22
-            TaaTextBox1.TabIndex = 23
-            TrcdTextBox1.TabIndex = 24
-            TrpTextBox1.TabIndex = 25
+            TbTaa1.TabIndex = 23
+            TbTrcd1.TabIndex = 24
+            TbTrp1.TabIndex = 25
             TbTras1.TabIndex = 26
             TbTrc1.TabIndex = 27
             TbTrfc1_1.TabIndex = 28
@@ -291,13 +291,13 @@ Partial Public Class SubOc
             TbTrrdl1.TabIndex = 33
             CbEnabled2.TabIndex = 34
             BtnCopy2.TabIndex = 35
-            DpcComboBox2.TabIndex = 36
+            CbDpc2.TabIndex = 36
             TbVdd2.TabIndex = 37
             TbFreq2.TabIndex = 38
             BtnCas2.TabIndex = 39
-            TaaTextBox2.TabIndex = 40
-            TrcdTextBox2.TabIndex = 41
-            TrpTextBox2.TabIndex = 42
+            TbTaa2.TabIndex = 40
+            TbTrcd2.TabIndex = 41
+            TbTrp2.TabIndex = 42
             TbTras2.TabIndex = 43
             TbTrc2.TabIndex = 44
             TbTrfc1_2.TabIndex = 45

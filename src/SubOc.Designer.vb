@@ -72,18 +72,18 @@ Partial Class SubOc
         Me.CbEnabled = New System.Windows.Forms.CheckBox()
         Me.CbEnabled2 = New System.Windows.Forms.CheckBox()
         Me.CbEnabled1 = New System.Windows.Forms.CheckBox()
-        Me.DpcComboBox2 = New System.Windows.Forms.ComboBox()
-        Me.DpcComboBox1 = New System.Windows.Forms.ComboBox()
-        Me.DpcLabel = New System.Windows.Forms.Label()
+        Me.CbDpc2 = New System.Windows.Forms.ComboBox()
+        Me.CbDpc1 = New System.Windows.Forms.ComboBox()
+        Me.LblDpc = New System.Windows.Forms.Label()
         Me.LblDpcMain = New System.Windows.Forms.Label()
-        Me.VddLabel = New System.Windows.Forms.Label()
+        Me.LblVdd = New System.Windows.Forms.Label()
         Me.LblVddMain = New System.Windows.Forms.Label()
         Me.PanelVdd1 = New System.Windows.Forms.Panel()
-        Me.VddTextBox1 = New System.Windows.Forms.TextBox()
-        Me.VddValueLabel1 = New System.Windows.Forms.Label()
-        Me.VddSubLabel1 = New System.Windows.Forms.Label()
+        Me.TbVdd1 = New System.Windows.Forms.TextBox()
+        Me.LblVddV1 = New System.Windows.Forms.Label()
+        Me.LblVdd1_1 = New System.Windows.Forms.Label()
         Me.PanelVdd2 = New System.Windows.Forms.Panel()
-        Me.VddSubLabel2 = New System.Windows.Forms.Label()
+        Me.LblVdd1_2 = New System.Windows.Forms.Label()
         Me.TbVdd2 = New System.Windows.Forms.TextBox()
         Me.LblVddV2 = New System.Windows.Forms.Label()
         Me.TbFreq2 = New System.Windows.Forms.TextBox()
@@ -94,18 +94,18 @@ Partial Class SubOc
         Me.BtnCas1 = New System.Windows.Forms.Button()
         Me.LblCas = New System.Windows.Forms.Label()
         Me.BtnCas0 = New System.Windows.Forms.Button()
-        Me.TaaTextBox2 = New System.Windows.Forms.TextBox()
-        Me.TaaLabel = New System.Windows.Forms.Label()
-        Me.TaaTextBox0 = New System.Windows.Forms.TextBox()
-        Me.TaaTextBox1 = New System.Windows.Forms.TextBox()
-        Me.TrcdTextBox2 = New System.Windows.Forms.TextBox()
-        Me.TrcdTextBox1 = New System.Windows.Forms.TextBox()
-        Me.TrcdTextBox0 = New System.Windows.Forms.TextBox()
-        Me.TrcdLabel = New System.Windows.Forms.Label()
-        Me.TrpTextBox2 = New System.Windows.Forms.TextBox()
-        Me.TrpTextBox1 = New System.Windows.Forms.TextBox()
-        Me.TrpTextBox0 = New System.Windows.Forms.TextBox()
-        Me.TrpLabel = New System.Windows.Forms.Label()
+        Me.TbTaa2 = New System.Windows.Forms.TextBox()
+        Me.LblTaa = New System.Windows.Forms.Label()
+        Me.TbTaa0 = New System.Windows.Forms.TextBox()
+        Me.TbTaa1 = New System.Windows.Forms.TextBox()
+        Me.TbTrcd2 = New System.Windows.Forms.TextBox()
+        Me.TbTrcd1 = New System.Windows.Forms.TextBox()
+        Me.TbTrcd0 = New System.Windows.Forms.TextBox()
+        Me.LblTrcd = New System.Windows.Forms.Label()
+        Me.TbTrp2 = New System.Windows.Forms.TextBox()
+        Me.TbTrp1 = New System.Windows.Forms.TextBox()
+        Me.TbTrp0 = New System.Windows.Forms.TextBox()
+        Me.LblTrp = New System.Windows.Forms.Label()
         Me.TbTras2 = New System.Windows.Forms.TextBox()
         Me.TbTras1 = New System.Windows.Forms.TextBox()
         Me.TbTras0 = New System.Windows.Forms.TextBox()
@@ -801,11 +801,11 @@ Partial Class SubOc
         Me.TlpOcConfig.Controls.Add(Me.CbEnabled, 1, 1)
         Me.TlpOcConfig.Controls.Add(Me.CbEnabled2, 3, 1)
         Me.TlpOcConfig.Controls.Add(Me.CbEnabled1, 2, 1)
-        Me.TlpOcConfig.Controls.Add(Me.DpcComboBox2, 3, 3)
-        Me.TlpOcConfig.Controls.Add(Me.DpcComboBox1, 2, 3)
-        Me.TlpOcConfig.Controls.Add(Me.DpcLabel, 0, 3)
+        Me.TlpOcConfig.Controls.Add(Me.CbDpc2, 3, 3)
+        Me.TlpOcConfig.Controls.Add(Me.CbDpc1, 2, 3)
+        Me.TlpOcConfig.Controls.Add(Me.LblDpc, 0, 3)
         Me.TlpOcConfig.Controls.Add(Me.LblDpcMain, 1, 3)
-        Me.TlpOcConfig.Controls.Add(Me.VddLabel, 0, 4)
+        Me.TlpOcConfig.Controls.Add(Me.LblVdd, 0, 4)
         Me.TlpOcConfig.Controls.Add(Me.LblVddMain, 1, 4)
         Me.TlpOcConfig.Controls.Add(Me.PanelVdd1, 2, 4)
         Me.TlpOcConfig.Controls.Add(Me.PanelVdd2, 3, 4)
@@ -817,18 +817,18 @@ Partial Class SubOc
         Me.TlpOcConfig.Controls.Add(Me.BtnCas1, 2, 6)
         Me.TlpOcConfig.Controls.Add(Me.LblCas, 0, 6)
         Me.TlpOcConfig.Controls.Add(Me.BtnCas0, 1, 6)
-        Me.TlpOcConfig.Controls.Add(Me.TaaTextBox2, 3, 7)
-        Me.TlpOcConfig.Controls.Add(Me.TaaLabel, 0, 7)
-        Me.TlpOcConfig.Controls.Add(Me.TaaTextBox0, 1, 7)
-        Me.TlpOcConfig.Controls.Add(Me.TaaTextBox1, 2, 7)
-        Me.TlpOcConfig.Controls.Add(Me.TrcdTextBox2, 3, 8)
-        Me.TlpOcConfig.Controls.Add(Me.TrcdTextBox1, 2, 8)
-        Me.TlpOcConfig.Controls.Add(Me.TrcdTextBox0, 1, 8)
-        Me.TlpOcConfig.Controls.Add(Me.TrcdLabel, 0, 8)
-        Me.TlpOcConfig.Controls.Add(Me.TrpTextBox2, 3, 9)
-        Me.TlpOcConfig.Controls.Add(Me.TrpTextBox1, 2, 9)
-        Me.TlpOcConfig.Controls.Add(Me.TrpTextBox0, 1, 9)
-        Me.TlpOcConfig.Controls.Add(Me.TrpLabel, 0, 9)
+        Me.TlpOcConfig.Controls.Add(Me.TbTaa2, 3, 7)
+        Me.TlpOcConfig.Controls.Add(Me.LblTaa, 0, 7)
+        Me.TlpOcConfig.Controls.Add(Me.TbTaa0, 1, 7)
+        Me.TlpOcConfig.Controls.Add(Me.TbTaa1, 2, 7)
+        Me.TlpOcConfig.Controls.Add(Me.TbTrcd2, 3, 8)
+        Me.TlpOcConfig.Controls.Add(Me.TbTrcd1, 2, 8)
+        Me.TlpOcConfig.Controls.Add(Me.TbTrcd0, 1, 8)
+        Me.TlpOcConfig.Controls.Add(Me.LblTrcd, 0, 8)
+        Me.TlpOcConfig.Controls.Add(Me.TbTrp2, 3, 9)
+        Me.TlpOcConfig.Controls.Add(Me.TbTrp1, 2, 9)
+        Me.TlpOcConfig.Controls.Add(Me.TbTrp0, 1, 9)
+        Me.TlpOcConfig.Controls.Add(Me.LblTrp, 0, 9)
         Me.TlpOcConfig.Controls.Add(Me.TbTras2, 3, 10)
         Me.TlpOcConfig.Controls.Add(Me.TbTras1, 2, 10)
         Me.TlpOcConfig.Controls.Add(Me.TbTras0, 1, 10)
@@ -987,42 +987,42 @@ Partial Class SubOc
         Me.CbEnabled1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.CbEnabled1.UseVisualStyleBackColor = True
         '
-        'DpcComboBox2
+        'CbDpc2
         '
-        Me.DpcComboBox2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DpcComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.DpcComboBox2.FormattingEnabled = True
-        Me.DpcComboBox2.Items.AddRange(New Object() {"1", "2", "3", "4"})
-        Me.DpcComboBox2.Location = New System.Drawing.Point(450, 95)
-        Me.DpcComboBox2.Margin = New System.Windows.Forms.Padding(20, 2, 20, 2)
-        Me.DpcComboBox2.Name = "CbDpc2"
-        Me.DpcComboBox2.Size = New System.Drawing.Size(32, 23)
-        Me.DpcComboBox2.TabIndex = 36
+        Me.CbDpc2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CbDpc2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CbDpc2.FormattingEnabled = True
+        Me.CbDpc2.Items.AddRange(New Object() {"1", "2", "3", "4"})
+        Me.CbDpc2.Location = New System.Drawing.Point(450, 95)
+        Me.CbDpc2.Margin = New System.Windows.Forms.Padding(20, 2, 20, 2)
+        Me.CbDpc2.Name = "CbDpc2"
+        Me.CbDpc2.Size = New System.Drawing.Size(32, 23)
+        Me.CbDpc2.TabIndex = 36
         '
-        'DpcComboBox1
+        'CbDpc1
         '
-        Me.DpcComboBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DpcComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.DpcComboBox1.FormattingEnabled = True
-        Me.DpcComboBox1.ItemHeight = 15
-        Me.DpcComboBox1.Items.AddRange(New Object() {"1", "2", "3", "4"})
-        Me.DpcComboBox1.Location = New System.Drawing.Point(377, 95)
-        Me.DpcComboBox1.Margin = New System.Windows.Forms.Padding(20, 2, 20, 2)
-        Me.DpcComboBox1.Name = "CbDpc1"
-        Me.DpcComboBox1.Size = New System.Drawing.Size(32, 23)
-        Me.DpcComboBox1.TabIndex = 19
+        Me.CbDpc1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CbDpc1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CbDpc1.FormattingEnabled = True
+        Me.CbDpc1.ItemHeight = 15
+        Me.CbDpc1.Items.AddRange(New Object() {"1", "2", "3", "4"})
+        Me.CbDpc1.Location = New System.Drawing.Point(377, 95)
+        Me.CbDpc1.Margin = New System.Windows.Forms.Padding(20, 2, 20, 2)
+        Me.CbDpc1.Name = "CbDpc1"
+        Me.CbDpc1.Size = New System.Drawing.Size(32, 23)
+        Me.CbDpc1.TabIndex = 19
         '
-        'DpcLabel
+        'LblDpc
         '
-        Me.DpcLabel.AutoSize = True
-        Me.DpcLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DpcLabel.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.DpcLabel.Location = New System.Drawing.Point(4, 93)
-        Me.DpcLabel.Name = "LblDpc"
-        Me.DpcLabel.Size = New System.Drawing.Size(276, 27)
-        Me.DpcLabel.TabIndex = 37
-        Me.DpcLabel.Text = "DIMM Per Channel (DPC)"
-        Me.DpcLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LblDpc.AutoSize = True
+        Me.LblDpc.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LblDpc.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblDpc.Location = New System.Drawing.Point(4, 93)
+        Me.LblDpc.Name = "LblDpc"
+        Me.LblDpc.Size = New System.Drawing.Size(276, 27)
+        Me.LblDpc.TabIndex = 37
+        Me.LblDpc.Text = "DIMM Per Channel (DPC)"
+        Me.LblDpc.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'LblDpcMain
         '
@@ -1035,17 +1035,17 @@ Partial Class SubOc
         Me.LblDpcMain.Text = "－"
         Me.LblDpcMain.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'VddLabel
+        'LblVdd
         '
-        Me.VddLabel.AutoSize = True
-        Me.VddLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.VddLabel.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.VddLabel.Location = New System.Drawing.Point(4, 121)
-        Me.VddLabel.Name = "LblVdd"
-        Me.VddLabel.Size = New System.Drawing.Size(276, 27)
-        Me.VddLabel.TabIndex = 17
-        Me.VddLabel.Text = "Module Nominal Voltage, VDD"
-        Me.VddLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LblVdd.AutoSize = True
+        Me.LblVdd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LblVdd.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblVdd.Location = New System.Drawing.Point(4, 121)
+        Me.LblVdd.Name = "LblVdd"
+        Me.LblVdd.Size = New System.Drawing.Size(276, 27)
+        Me.LblVdd.TabIndex = 17
+        Me.LblVdd.Text = "Module Nominal Voltage, VDD"
+        Me.LblVdd.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'LblVddMain
         '
@@ -1060,9 +1060,9 @@ Partial Class SubOc
         '
         'PanelVdd1
         '
-        Me.PanelVdd1.Controls.Add(Me.VddTextBox1)
-        Me.PanelVdd1.Controls.Add(Me.VddValueLabel1)
-        Me.PanelVdd1.Controls.Add(Me.VddSubLabel1)
+        Me.PanelVdd1.Controls.Add(Me.TbVdd1)
+        Me.PanelVdd1.Controls.Add(Me.LblVddV1)
+        Me.PanelVdd1.Controls.Add(Me.LblVdd1_1)
         Me.PanelVdd1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelVdd1.Location = New System.Drawing.Point(357, 121)
         Me.PanelVdd1.Margin = New System.Windows.Forms.Padding(0)
@@ -1070,39 +1070,39 @@ Partial Class SubOc
         Me.PanelVdd1.Size = New System.Drawing.Size(72, 27)
         Me.PanelVdd1.TabIndex = 20
         '
-        'VddTextBox1
+        'TbVdd1
         '
-        Me.VddTextBox1.Location = New System.Drawing.Point(22, 2)
-        Me.VddTextBox1.MaxLength = 2
-        Me.VddTextBox1.Name = "TbVdd1"
-        Me.VddTextBox1.Size = New System.Drawing.Size(30, 23)
-        Me.VddTextBox1.TabIndex = 20
-        Me.VddTextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbVdd1.Location = New System.Drawing.Point(22, 2)
+        Me.TbVdd1.MaxLength = 2
+        Me.TbVdd1.Name = "TbVdd1"
+        Me.TbVdd1.Size = New System.Drawing.Size(30, 23)
+        Me.TbVdd1.TabIndex = 20
+        Me.TbVdd1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'VddValueLabel1
+        'LblVddV1
         '
-        Me.VddValueLabel1.AutoSize = True
-        Me.VddValueLabel1.Location = New System.Drawing.Point(55, 8)
-        Me.VddValueLabel1.Name = "LblVddV1"
-        Me.VddValueLabel1.Size = New System.Drawing.Size(15, 15)
-        Me.VddValueLabel1.TabIndex = 1
-        Me.VddValueLabel1.Text = "V"
-        Me.VddValueLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LblVddV1.AutoSize = True
+        Me.LblVddV1.Location = New System.Drawing.Point(55, 8)
+        Me.LblVddV1.Name = "LblVddV1"
+        Me.LblVddV1.Size = New System.Drawing.Size(15, 15)
+        Me.LblVddV1.TabIndex = 1
+        Me.LblVddV1.Text = "V"
+        Me.LblVddV1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'VddSubLabel1
+        'LblVdd1_1
         '
-        Me.VddSubLabel1.AutoSize = True
-        Me.VddSubLabel1.Location = New System.Drawing.Point(3, 8)
-        Me.VddSubLabel1.Name = "LblVdd1_1"
-        Me.VddSubLabel1.Size = New System.Drawing.Size(18, 15)
-        Me.VddSubLabel1.TabIndex = 0
-        Me.VddSubLabel1.Text = "1."
-        Me.VddSubLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LblVdd1_1.AutoSize = True
+        Me.LblVdd1_1.Location = New System.Drawing.Point(3, 8)
+        Me.LblVdd1_1.Name = "LblVdd1_1"
+        Me.LblVdd1_1.Size = New System.Drawing.Size(18, 15)
+        Me.LblVdd1_1.TabIndex = 0
+        Me.LblVdd1_1.Text = "1."
+        Me.LblVdd1_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'PanelVdd2
         '
         Me.PanelVdd2.BackColor = System.Drawing.Color.Transparent
-        Me.PanelVdd2.Controls.Add(Me.VddSubLabel2)
+        Me.PanelVdd2.Controls.Add(Me.LblVdd1_2)
         Me.PanelVdd2.Controls.Add(Me.TbVdd2)
         Me.PanelVdd2.Controls.Add(Me.LblVddV2)
         Me.PanelVdd2.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1112,15 +1112,15 @@ Partial Class SubOc
         Me.PanelVdd2.Size = New System.Drawing.Size(72, 27)
         Me.PanelVdd2.TabIndex = 36
         '
-        'VddSubLabel2
+        'LblVdd1_2
         '
-        Me.VddSubLabel2.AutoSize = True
-        Me.VddSubLabel2.Location = New System.Drawing.Point(3, 8)
-        Me.VddSubLabel2.Name = "LblVdd1_2"
-        Me.VddSubLabel2.Size = New System.Drawing.Size(18, 15)
-        Me.VddSubLabel2.TabIndex = 3
-        Me.VddSubLabel2.Text = "1."
-        Me.VddSubLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LblVdd1_2.AutoSize = True
+        Me.LblVdd1_2.Location = New System.Drawing.Point(3, 8)
+        Me.LblVdd1_2.Name = "LblVdd1_2"
+        Me.LblVdd1_2.Size = New System.Drawing.Size(18, 15)
+        Me.LblVdd1_2.TabIndex = 3
+        Me.LblVdd1_2.Text = "1."
+        Me.LblVdd1_2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'TbVdd2
         '
@@ -1228,140 +1228,140 @@ Partial Class SubOc
         Me.BtnCas0.Text = "Edit"
         Me.BtnCas0.UseVisualStyleBackColor = True
         '
-        'TaaTextBox2
+        'TbTaa2
         '
-        Me.TaaTextBox2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TaaTextBox2.Location = New System.Drawing.Point(432, 207)
-        Me.TaaTextBox2.Margin = New System.Windows.Forms.Padding(2)
-        Me.TaaTextBox2.MaxLength = 2
-        Me.TaaTextBox2.Name = "TbTaa2"
-        Me.TaaTextBox2.Size = New System.Drawing.Size(68, 23)
-        Me.TaaTextBox2.TabIndex = 40
-        Me.TaaTextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTaa2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTaa2.Location = New System.Drawing.Point(432, 207)
+        Me.TbTaa2.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTaa2.MaxLength = 2
+        Me.TbTaa2.Name = "TbTaa2"
+        Me.TbTaa2.Size = New System.Drawing.Size(68, 23)
+        Me.TbTaa2.TabIndex = 40
+        Me.TbTaa2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TaaLabel
+        'LblTaa
         '
-        Me.TaaLabel.AutoSize = True
-        Me.TaaLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TaaLabel.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TaaLabel.Location = New System.Drawing.Point(4, 205)
-        Me.TaaLabel.Name = "LblTaa"
-        Me.TaaLabel.Size = New System.Drawing.Size(276, 27)
-        Me.TaaLabel.TabIndex = 1
-        Me.TaaLabel.Text = "CAS Latency Time (tAA)"
-        Me.TaaLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LblTaa.AutoSize = True
+        Me.LblTaa.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LblTaa.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblTaa.Location = New System.Drawing.Point(4, 205)
+        Me.LblTaa.Name = "LblTaa"
+        Me.LblTaa.Size = New System.Drawing.Size(276, 27)
+        Me.LblTaa.TabIndex = 1
+        Me.LblTaa.Text = "CAS Latency Time (tAA)"
+        Me.LblTaa.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'TaaTextBox0
+        'TbTaa0
         '
-        Me.TaaTextBox0.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TaaTextBox0.Location = New System.Drawing.Point(286, 207)
-        Me.TaaTextBox0.Margin = New System.Windows.Forms.Padding(2)
-        Me.TaaTextBox0.MaxLength = 2
-        Me.TaaTextBox0.Name = "TbTaa0"
-        Me.TaaTextBox0.Size = New System.Drawing.Size(68, 23)
-        Me.TaaTextBox0.TabIndex = 2
-        Me.TaaTextBox0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTaa0.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTaa0.Location = New System.Drawing.Point(286, 207)
+        Me.TbTaa0.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTaa0.MaxLength = 2
+        Me.TbTaa0.Name = "TbTaa0"
+        Me.TbTaa0.Size = New System.Drawing.Size(68, 23)
+        Me.TbTaa0.TabIndex = 2
+        Me.TbTaa0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TaaTextBox1
+        'TbTaa1
         '
-        Me.TaaTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TaaTextBox1.Location = New System.Drawing.Point(359, 207)
-        Me.TaaTextBox1.Margin = New System.Windows.Forms.Padding(2)
-        Me.TaaTextBox1.MaxLength = 2
-        Me.TaaTextBox1.Name = "TbTaa1"
-        Me.TaaTextBox1.Size = New System.Drawing.Size(68, 23)
-        Me.TaaTextBox1.TabIndex = 23
-        Me.TaaTextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTaa1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTaa1.Location = New System.Drawing.Point(359, 207)
+        Me.TbTaa1.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTaa1.MaxLength = 2
+        Me.TbTaa1.Name = "TbTaa1"
+        Me.TbTaa1.Size = New System.Drawing.Size(68, 23)
+        Me.TbTaa1.TabIndex = 23
+        Me.TbTaa1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TrcdTextBox2
+        'TbTrcd2
         '
-        Me.TrcdTextBox2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrcdTextBox2.Location = New System.Drawing.Point(432, 235)
-        Me.TrcdTextBox2.Margin = New System.Windows.Forms.Padding(2)
-        Me.TrcdTextBox2.MaxLength = 2
-        Me.TrcdTextBox2.Name = "TbTrcd2"
-        Me.TrcdTextBox2.Size = New System.Drawing.Size(68, 23)
-        Me.TrcdTextBox2.TabIndex = 41
-        Me.TrcdTextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTrcd2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTrcd2.Location = New System.Drawing.Point(432, 235)
+        Me.TbTrcd2.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTrcd2.MaxLength = 2
+        Me.TbTrcd2.Name = "TbTrcd2"
+        Me.TbTrcd2.Size = New System.Drawing.Size(68, 23)
+        Me.TbTrcd2.TabIndex = 41
+        Me.TbTrcd2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TrcdTextBox1
+        'TbTrcd1
         '
-        Me.TrcdTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrcdTextBox1.Location = New System.Drawing.Point(359, 235)
-        Me.TrcdTextBox1.Margin = New System.Windows.Forms.Padding(2)
-        Me.TrcdTextBox1.MaxLength = 2
-        Me.TrcdTextBox1.Name = "TbTrcd1"
-        Me.TrcdTextBox1.Size = New System.Drawing.Size(68, 23)
-        Me.TrcdTextBox1.TabIndex = 24
-        Me.TrcdTextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTrcd1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTrcd1.Location = New System.Drawing.Point(359, 235)
+        Me.TbTrcd1.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTrcd1.MaxLength = 2
+        Me.TbTrcd1.Name = "TbTrcd1"
+        Me.TbTrcd1.Size = New System.Drawing.Size(68, 23)
+        Me.TbTrcd1.TabIndex = 24
+        Me.TbTrcd1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TrcdTextBox0
+        'TbTrcd0
         '
-        Me.TrcdTextBox0.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrcdTextBox0.Location = New System.Drawing.Point(286, 235)
-        Me.TrcdTextBox0.Margin = New System.Windows.Forms.Padding(2)
-        Me.TrcdTextBox0.MaxLength = 2
-        Me.TrcdTextBox0.Name = "TbTrcd0"
-        Me.TrcdTextBox0.Size = New System.Drawing.Size(68, 23)
-        Me.TrcdTextBox0.TabIndex = 3
-        Me.TrcdTextBox0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTrcd0.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTrcd0.Location = New System.Drawing.Point(286, 235)
+        Me.TbTrcd0.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTrcd0.MaxLength = 2
+        Me.TbTrcd0.Name = "TbTrcd0"
+        Me.TbTrcd0.Size = New System.Drawing.Size(68, 23)
+        Me.TbTrcd0.TabIndex = 3
+        Me.TbTrcd0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TrcdLabel
+        'LblTrcd
         '
-        Me.TrcdLabel.AutoSize = True
-        Me.TrcdLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrcdLabel.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TrcdLabel.Location = New System.Drawing.Point(4, 233)
-        Me.TrcdLabel.Name = "LblTrcd"
-        Me.TrcdLabel.Size = New System.Drawing.Size(276, 27)
-        Me.TrcdLabel.TabIndex = 14
-        Me.TrcdLabel.Text = "RAS to CAS Delay Time (tRCD)"
-        Me.TrcdLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LblTrcd.AutoSize = True
+        Me.LblTrcd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LblTrcd.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblTrcd.Location = New System.Drawing.Point(4, 233)
+        Me.LblTrcd.Name = "LblTrcd"
+        Me.LblTrcd.Size = New System.Drawing.Size(276, 27)
+        Me.LblTrcd.TabIndex = 14
+        Me.LblTrcd.Text = "RAS to CAS Delay Time (tRCD)"
+        Me.LblTrcd.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'TrpTextBox2
+        'TbTrp2
         '
-        Me.TrpTextBox2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrpTextBox2.Location = New System.Drawing.Point(432, 263)
-        Me.TrpTextBox2.Margin = New System.Windows.Forms.Padding(2)
-        Me.TrpTextBox2.MaxLength = 2
-        Me.TrpTextBox2.Name = "TbTrp2"
-        Me.TrpTextBox2.Size = New System.Drawing.Size(68, 23)
-        Me.TrpTextBox2.TabIndex = 42
-        Me.TrpTextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTrp2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTrp2.Location = New System.Drawing.Point(432, 263)
+        Me.TbTrp2.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTrp2.MaxLength = 2
+        Me.TbTrp2.Name = "TbTrp2"
+        Me.TbTrp2.Size = New System.Drawing.Size(68, 23)
+        Me.TbTrp2.TabIndex = 42
+        Me.TbTrp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TrpTextBox1
+        'TbTrp1
         '
-        Me.TrpTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrpTextBox1.Location = New System.Drawing.Point(359, 263)
-        Me.TrpTextBox1.Margin = New System.Windows.Forms.Padding(2)
-        Me.TrpTextBox1.MaxLength = 2
-        Me.TrpTextBox1.Name = "TbTrp1"
-        Me.TrpTextBox1.Size = New System.Drawing.Size(68, 23)
-        Me.TrpTextBox1.TabIndex = 25
-        Me.TrpTextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTrp1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTrp1.Location = New System.Drawing.Point(359, 263)
+        Me.TbTrp1.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTrp1.MaxLength = 2
+        Me.TbTrp1.Name = "TbTrp1"
+        Me.TbTrp1.Size = New System.Drawing.Size(68, 23)
+        Me.TbTrp1.TabIndex = 25
+        Me.TbTrp1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TrpTextBox0
+        'TbTrp0
         '
-        Me.TrpTextBox0.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrpTextBox0.Location = New System.Drawing.Point(286, 263)
-        Me.TrpTextBox0.Margin = New System.Windows.Forms.Padding(2)
-        Me.TrpTextBox0.MaxLength = 2
-        Me.TrpTextBox0.Name = "TbTrp0"
-        Me.TrpTextBox0.Size = New System.Drawing.Size(68, 23)
-        Me.TrpTextBox0.TabIndex = 4
-        Me.TrpTextBox0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TbTrp0.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TbTrp0.Location = New System.Drawing.Point(286, 263)
+        Me.TbTrp0.Margin = New System.Windows.Forms.Padding(2)
+        Me.TbTrp0.MaxLength = 2
+        Me.TbTrp0.Name = "TbTrp0"
+        Me.TbTrp0.Size = New System.Drawing.Size(68, 23)
+        Me.TbTrp0.TabIndex = 4
+        Me.TbTrp0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TrpLabel
+        'LblTrp
         '
-        Me.TrpLabel.AutoSize = True
-        Me.TrpLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TrpLabel.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TrpLabel.Location = New System.Drawing.Point(4, 261)
-        Me.TrpLabel.Name = "LblTrp"
-        Me.TrpLabel.Size = New System.Drawing.Size(276, 27)
-        Me.TrpLabel.TabIndex = 8
-        Me.TrpLabel.Text = "Row Precharge Delay Time (tRP)"
-        Me.TrpLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LblTrp.AutoSize = True
+        Me.LblTrp.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LblTrp.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblTrp.Location = New System.Drawing.Point(4, 261)
+        Me.LblTrp.Name = "LblTrp"
+        Me.LblTrp.Size = New System.Drawing.Size(276, 27)
+        Me.LblTrp.TabIndex = 8
+        Me.LblTrp.Text = "Row Precharge Delay Time (tRP)"
+        Me.LblTrp.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'TbTras2
         '

@@ -113,7 +113,7 @@ Partial Public Class SubOc
     '変更前の値を保持する変数
     Private bfValVdd1 As String
     ''' <summary>
-    ''' Only profiles 1 and 2 keep a previous voltage value, matching VddTextBox1 and TbVdd2; there
+    ''' Only profiles 1 and 2 keep a previous voltage value, matching TbVdd1 and TbVdd2; there
     ''' is no profile-0 voltage box.
     ''' </summary>
     Private bfValVdd2 As String

@@ -19,18 +19,18 @@ Public Class SubOcTests
                 Dim oc = OpenEasy()
                 Try
                     Assert.Equal("2400", oc.TbFreq0.Text)
-                    Assert.Equal("17", oc.TaaTextBox0.Text)
+                    Assert.Equal("17", oc.TbTaa0.Text)
                     Click(oc.LblAdvanced)
                     Type(oc.TbTwtrs0, "40", oc.TbTwtrl0)
                     Assert.Equal("01 0B", Bytes(43, 44))
                     Type(oc.TbTwtrl0, "3", oc.TbTwr0)
                     Assert.Equal("01 14", Bytes(43, 45))
-                    Type(oc.TbFreq0, "3200", oc.TaaTextBox0)
+                    Type(oc.TbFreq0, "3200", oc.TbTaa0)
                     Assert.Equal("05 00", Bytes(18, 125))
                     Assert.Equal("DDR4-3200 ", Main.TabCmd1.Text.Substring(0, 10))
-                    Type(oc.TaaTextBox0, "22", oc.TrcdTextBox0)
+                    Type(oc.TbTaa0, "22", oc.TbTrcd0)
                     Assert.Equal("6E 00", Bytes(24, 123))
-                    Type(oc.TbTras0, "56", oc.TrcdTextBox0)
+                    Type(oc.TbTras0, "56", oc.TbTrcd0)
                     Assert.Equal("11 18", Bytes(27, 28))
                     Type(oc.TbTrc0, "72", oc.TbTrfc1_0)
                     Assert.Equal("11 68 00", Bytes(27, 29, 120))
@@ -43,7 +43,7 @@ Public Class SubOcTests
                     Type(oc.TbTwtrs0, "4", oc.TbTwtrl0)
                     Assert.Equal("00 14", Bytes(43, 44))
                     Assert.NotEqual(Hex(Module4().Skip(126).Take(2)), Bytes(126, 127))
-                    Type(oc.TbTras0, "51", oc.TrcdTextBox0)
+                    Type(oc.TbTras0, "51", oc.TbTrcd0)
                     Assert.Equal("10 F8", Bytes(27, 28))
 
                     Type(oc.TbTrc0, "", oc.TbTrfc1_0)
@@ -52,7 +52,7 @@ Public Class SubOcTests
                     Assert.Equal("72", oc.TbTrc0.Text)
                     Assert.Equal("68", Main.HexSpdBuffer(29))
                     Using d As New Dialogs("OK")
-                        Type(oc.TbFreq0, "50", oc.TaaTextBox0)
+                        Type(oc.TbFreq0, "50", oc.TbTaa0)
                         Assert.True(d.Saw("Frequency editable range"))
                     End Using
                     Assert.Equal("3200", oc.TbFreq0.Text)
@@ -81,11 +81,11 @@ Public Class SubOcTests
                     Assert.Equal("2400", oc.TbFreq1.Text)
                     oc.CbEnabled2.Checked = True
                     Assert.Equal("03", Main.HexSpdBuffer(386))
-                    oc.DpcComboBox1.SelectedItem = "3"
+                    oc.CbDpc1.SelectedItem = "3"
                     Assert.Equal("0B", Main.HexSpdBuffer(386))
-                    Type(oc.VddTextBox1, "5", oc.TbFreq1)
+                    Type(oc.TbVdd1, "5", oc.TbFreq1)
                     Assert.Equal("85", Main.HexSpdBuffer(393))
-                    Type(oc.TaaTextBox1, "16", oc.TrcdTextBox1)
+                    Type(oc.TbTaa1, "16", oc.TbTrcd1)
                     Assert.Equal("6B", Main.HexSpdBuffer(401))
                     oc.CbEnabled1.Checked = False
                     Assert.Equal("00 00 08 00", Bytes(384, 385, 386, 387))
