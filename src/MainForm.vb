@@ -684,22 +684,15 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub TbIncremet_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TbIncrement.KeyPress
+    Private Sub TbIncrement_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TbIncrement.KeyPress
         PutCharIfInt(e)
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handles KeyPress. The EventArgs overload with the same name is the
-    ''' TextChanged handler, wired in MainForm_Shown.
-    ''' </summary>
-    Private Sub TbYearCode_TextChanged(sender As Object, e As KeyPressEventArgs) Handles TbYearCode.KeyPress
+    Private Sub TbYearCode_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TbYearCode.KeyPress
         PutCharIfHex(e)
     End Sub
 
-    ''' <summary>
-    ''' Same split as the year code: KeyPress here, TextChanged in the EventArgs overload.
-    ''' </summary>
-    Private Sub TbWeekCode_TextChanged(sender As Object, e As KeyPressEventArgs) Handles TbWeekCode.KeyPress
+    Private Sub TbWeekCode_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TbWeekCode.KeyPress
         PutCharIfHex(e)
     End Sub
 
@@ -756,7 +749,7 @@ Public Class MainForm
     End Sub
 
     ' 半角数字以外が入力されていたら 1 に戻します
-    Private Sub TbIncremet_TextChanged(sender As Object, e As EventArgs) Handles TbIncrement.TextChanged
+    Private Sub TbIncrement_TextChanged(sender As Object, e As EventArgs) Handles TbIncrement.TextChanged
 
         Dim increment As String = TbIncrement.Text
 
@@ -2788,15 +2781,15 @@ Public Class MainForm
 
     End Function
 
-    Private Sub LblRange_MouseLeave(sender As Object, e As EventArgs) Handles LblSwpRange.MouseLeave
+    Private Sub LblSwpRange_MouseLeave(sender As Object, e As EventArgs) Handles LblSwpRange.MouseLeave
         LblSwpRange.LinkBehavior = LinkBehavior.AlwaysUnderline
     End Sub
 
-    Private Sub LblRange_MouseHover(sender As Object, e As EventArgs) Handles LblSwpRange.MouseHover
+    Private Sub LblSwpRange_MouseHover(sender As Object, e As EventArgs) Handles LblSwpRange.MouseHover
         LblSwpRange.LinkBehavior = LinkBehavior.NeverUnderline
     End Sub
 
-    Private Sub LblRange_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LblSwpRange.LinkClicked
+    Private Sub LblSwpRange_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LblSwpRange.LinkClicked
         ' ShowDialog blocks until ProtectRange closes.
         My.Forms.ProtectRange.ShowDialog()
     End Sub
