@@ -282,11 +282,11 @@ Public Class LibCalc
         ' tRC upper bits, so the tRC nibble read here is written back unchanged.
         Dim spdTrasUpperNibbleHex As String = "00"
         Select Case profileNo
-            Case 0
+            Case PLAIN
                 spdTrasUpperNibbleHex = MainForm.HexSpdBuffer(27)
-            Case 1
+            Case XMP_PRO1
                 spdTrasUpperNibbleHex = MainForm.HexSpdBuffer(404)
-            Case 2
+            Case XMP_PRO2
                 spdTrasUpperNibbleHex = MainForm.HexSpdBuffer(451)
         End Select
         Dim trasUpperNibble As String = Left(spdTrasUpperNibbleHex, 1)
@@ -356,11 +356,11 @@ Public Class LibCalc
         ' bits go in the high nibble.
         Dim spdTrasUpperNibbleHex As String = "00"
         Select Case profileNo
-            Case 0
+            Case PLAIN
                 spdTrasUpperNibbleHex = MainForm.HexSpdBuffer(27)
-            Case 1
+            Case XMP_PRO1
                 spdTrasUpperNibbleHex = MainForm.HexSpdBuffer(404)
-            Case 2
+            Case XMP_PRO2
                 spdTrasUpperNibbleHex = MainForm.HexSpdBuffer(451)
         End Select
         Dim trasUpperNibble As String = Right(spdTrasUpperNibbleHex, 1)
@@ -551,7 +551,7 @@ Public Class LibCalc
         Dim ret(1) As String
 
         Dim tckAvgMinNs As Decimal
-        tckAvgMinNs = GetTckNs(0)
+        tckAvgMinNs = GetTckNs(PLAIN)
 
         Dim spdTwtrWtrsHex As String
         spdTwtrWtrsHex = MainForm.HexSpdBuffer(43)
@@ -612,7 +612,7 @@ Public Class LibCalc
 
     Public Function Hex2Wtr(ByVal msbHex As String, ByVal lsbHex As String, ByVal isWtrs As Boolean) As String
         Dim tckAvgMinNs As Decimal
-        tckAvgMinNs = GetTckNs(0)
+        tckAvgMinNs = GetTckNs(PLAIN)
 
         ' Mirrors TwtrStr2Hex: with isWtrs the low nibble is used, otherwise the high one.
         Dim twtrUpperNibbleHex As String = Right(msbHex, 1)
@@ -785,13 +785,13 @@ Public Class LibCalc
         Dim tCKAVGMinMtbUnitIndex As Integer = 18
         Dim tCKAVGminOffsetIndex As Integer = 125
         Select Case profileNo
-            Case 0
+            Case PLAIN
                 tCKAVGMinMtbUnitIndex = 18
                 tCKAVGminOffsetIndex = 125
-            Case 1
+            Case XMP_PRO1
                 tCKAVGMinMtbUnitIndex = 396
                 tCKAVGminOffsetIndex = 431
-            Case 2
+            Case XMP_PRO2
                 tCKAVGMinMtbUnitIndex = 443
                 tCKAVGminOffsetIndex = 478
         End Select

@@ -983,7 +983,7 @@ Public Class MainForm
             Case LibRunState.DEVICE_NOT_PRESENT
 
                 ftStatus = FtdiNative.FT_Open(&H0, FtdiNative.ftHandle)
-                If ftStatus = &H0 AndAlso FtdiNative.FT_Close(FtdiNative.ftHandle) = &H0 Then
+                If ftStatus = FtdiNative.FT_OK AndAlso FtdiNative.FT_Close(FtdiNative.ftHandle) = FtdiNative.FT_OK Then
                     OperateSpd.IsDeviceSpdReady(False, FOR_BUFFER_STATUS)
                     RunState.State = LibRunState.READY
                 End If
@@ -992,7 +992,7 @@ Public Class MainForm
             Case LibRunState.READY
 
                 ftStatus = FtdiNative.FT_Open(&H0, FtdiNative.ftHandle)
-                If ftStatus <> &H0 Then
+                If ftStatus <> FtdiNative.FT_OK Then
                     FtdiNative.FT_Close(FtdiNative.ftHandle)
                     OperateSpd.IsDeviceSpdReady(False, FOR_BUFFER_STATUS)
                     RunState.State = LibRunState.DEVICE_NOT_PRESENT
@@ -1011,7 +1011,7 @@ Public Class MainForm
                     ' ここにデバイスの存在チェック
                     ftStatus = FtdiNative.FT_Open(0, FtdiNative.ftHandle)
 
-                    If ftStatus = &H0 Then
+                    If ftStatus = FtdiNative.FT_OK Then
                         RunState.State = LibRunState.READY
                     Else
                         FtdiNative.FT_Close(FtdiNative.ftHandle)
@@ -1030,7 +1030,7 @@ Public Class MainForm
             Case LibRunState.FAIL
 
                 ftStatus = FtdiNative.FT_Open(&H0, FtdiNative.ftHandle)
-                If ftStatus <> &H0 Then
+                If ftStatus <> FtdiNative.FT_OK Then
                     FtdiNative.FT_Close(FtdiNative.ftHandle)
                     OperateSpd.IsDeviceSpdReady(False, FOR_BUFFER_STATUS)
                     RunState.State = LibRunState.DEVICE_NOT_PRESENT
@@ -1043,7 +1043,7 @@ Public Class MainForm
                 ' state stays DLL_NOT_ACTIVE until the DLL can be loaded.
                 Try
                     ftStatus = FtdiNative.FT_Open(&H0, FtdiNative.ftHandle)
-                    If ftStatus <> &H0 Then
+                    If ftStatus <> FtdiNative.FT_OK Then
                         FtdiNative.FT_Close(FtdiNative.ftHandle)
                         OperateSpd.IsDeviceSpdReady(False, FOR_BUFFER_STATUS)
                         RunState.State = LibRunState.DEVICE_NOT_PRESENT

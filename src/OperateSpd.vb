@@ -240,7 +240,7 @@ Public Class OperateSpd
             LibStatus.VerifyResultStatus = 3
             Messages.SetMessage(VERIFY_NG, ERR, "")
             If noMsgBox = False Then
-                MainForm.RunState.State = 4
+                MainForm.RunState.State = LibRunState.FAIL
                 If MessageBox.Show(Messages.GetInfo(2010) & vbCrLf & Messages.GetInfo(2011), "SPD PROGRAMMER 2", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                     Dim frm = New VerifyResult
                     frm.Show()
@@ -274,7 +274,7 @@ Public Class OperateSpd
         MainForm.RpsRange = RpsRange
         If RpsRange = "0000" Then
             ' forWriteCmd leaves RunState unchanged.
-            If forWriteCmd = False Then MainForm.RunState.State = 3
+            If forWriteCmd = False Then MainForm.RunState.State = LibRunState.PASS
             If noMessage = False Then
                 Messages.SetMessage(RPS_DISABLED, INFO, "")
                 CurrentProtect.ShowDialog()
@@ -282,7 +282,7 @@ Public Class OperateSpd
             Return RPS_DISABLED
 
         ElseIf RpsRange = "1111" Then
-            If forWriteCmd = False Then MainForm.RunState.State = 3
+            If forWriteCmd = False Then MainForm.RunState.State = LibRunState.PASS
             If noMessage = False Then
                 Messages.SetMessage(RPS_FULL_ENABLED, INFO, "")
                 CurrentProtect.ShowDialog()
@@ -290,7 +290,7 @@ Public Class OperateSpd
             Return RPS_FULL_ENABLED
 
         Else
-            If forWriteCmd = False Then MainForm.RunState.State = 3
+            If forWriteCmd = False Then MainForm.RunState.State = LibRunState.PASS
             If noMessage = False Then
                 Messages.SetMessage(RPS_SOME_ENABLED, INFO, "")
                 CurrentProtect.ShowDialog()
@@ -395,11 +395,11 @@ Public Class OperateSpd
                 FT_SetLatencyTimer(ftHandle, 2)
                 ' Mode 0 resets the bit mode before switching, so the new mode starts from a known
                 ' state.
-                FT_SetBitMode(ftHandle, 0, &H0)
+                FT_SetBitMode(ftHandle, 0, FT_SETBITMODE_RESET)
                 ' Mode 4 is synchronous bit-bang, in which every byte written is also sampled
                 ' back. Every bus write is therefore followed by a read of the same length,
                 ' keeping the receive queue aligned with the next command.
-                FT_SetBitMode(ftHandle, &H3B, &H4)
+                FT_SetBitMode(ftHandle, &H3B, FT_SETBITMODE_SYNCHRONOUS_BIT_BANG)
                 ' Purging drops stale samples so the first read after opening lines up with this
                 ' session's writes.
                 FT_Purge(ftHandle, FT_PURGE_RX Or FT_PURGE_TX)
