@@ -206,10 +206,10 @@ Public Class LibCalc
             Return ret
         End If
 
-        Dim mtb As Decimal = TxxHex2Ns(txxHex, offsetHex)
+        Dim txxNs As Decimal = TxxHex2Ns(txxHex, offsetHex)
 
         ' Decimal Math.Round rounds halves to even, so 16.5 clocks becomes 16.
-        ret = Math.Round(mtb / tckAvgMinNs).ToString
+        ret = Math.Round(txxNs / tckAvgMinNs).ToString
 
         Return ret
 
@@ -306,9 +306,9 @@ Public Class LibCalc
         ' Time is floored to whole nanoseconds before conversion. 52 clocks at 0.625 ns is 32.5
         ' ns, kept as 32 ns = 256 MTB, which gives nibble 1 and LSB 00.
         trasNs = Int32.Parse(trasStr) * tCKAVGminNs
-        Dim mtb As Int32 = Math.Floor(trasNs)
+        Dim trasWholeNs As Int32 = Math.Floor(trasNs)
 
-        Dim mtbHex As String = Convert.ToString(Convert.ToInt32(mtb / LibCalc.MTB), 16).ToUpper()
+        Dim mtbHex As String = Convert.ToString(Convert.ToInt32(trasWholeNs / MTB), 16).ToUpper()
 
         Do While mtbHex.Length < 3
             mtbHex = "0" & mtbHex
@@ -330,15 +330,15 @@ Public Class LibCalc
         ' The tRAS upper bits are the low nibble of the shared byte.
         Dim trasHex As String = Right(upperNibblesHex, 1) & trasLsbHex
 
-        Dim mtb As Integer
+        Dim trasMtb As Integer
 
-        mtb = LibConvert.Hex2Int(trasHex)
+        trasMtb = LibConvert.Hex2Int(trasHex)
 
         Dim tRASminNs As Integer
 
         ' The Integer target rounds to whole nanoseconds, and the result is rounded up to whole
         ' clocks. For example, 256 MTB = 32 ns, and 32 / 0.625 = 51.2, which gives 52.
-        tRASminNs = mtb * LibCalc.MTB
+        tRASminNs = trasMtb * MTB
 
         If tCKAVGminNs = 0 Then
             Return "0"
@@ -610,7 +610,7 @@ Public Class LibCalc
         Return ret
     End Function
 
-    Public Function Hex2Wtr(ByVal msbHex As String, ByVal lsbHex As String, ByVal isWtrs As Boolean) As String
+    Public Function Hex2TwtrStr(ByVal msbHex As String, ByVal lsbHex As String, ByVal isWtrs As Boolean) As String
         Dim tckAvgMinNs As Decimal
         tckAvgMinNs = GetTckNs(PLAIN)
 
@@ -626,17 +626,17 @@ Public Class LibCalc
 
         End If
 
-        Dim trtrMTB As Integer
+        Dim twtrMTB As Integer
 
-        trtrMTB = LibConvert.Hex2Int(twtrHex)
+        twtrMTB = LibConvert.Hex2Int(twtrHex)
 
         Dim twtrNs As Decimal
 
-        twtrNs = trtrMTB * MTB
+        twtrNs = twtrMTB * MTB
 
         Dim ret As String
         If tckAvgMinNs = 0 Then
-            ret = CInt(0)
+            ret = "0"
         Else
             ' Flooring to hundredths first trims the excess from a three-decimal tCK. 2.5 / 0.833
             ' = 3.0012 would ceil to 4, but 3.00 gives 3.

@@ -1383,8 +1383,8 @@ Public Class MainForm
                 SubOc.TbTccdl0.Text = LibCalc.Hex2TxxStr(HexSpdBuffer(40), HexSpdBuffer(117), LibCalc.PLAIN, "")
 
                 SubOc.TbTwr0.Text = LibCalc.Hex2Txx2Str(HexSpdBuffer(41), HexSpdBuffer(42), LibCalc.PLAIN)
-                SubOc.TbTwtrs0.Text = LibCalc.Hex2Wtr(HexSpdBuffer(43), HexSpdBuffer(44), True)
-                SubOc.TbTwtrl0.Text = LibCalc.Hex2Wtr(HexSpdBuffer(43), HexSpdBuffer(45), False)
+                SubOc.TbTwtrs0.Text = LibCalc.Hex2TwtrStr(HexSpdBuffer(43), HexSpdBuffer(44), True)
+                SubOc.TbTwtrl0.Text = LibCalc.Hex2TwtrStr(HexSpdBuffer(43), HexSpdBuffer(45), False)
 
             End If
         End If
