@@ -344,7 +344,6 @@ Public Class MainForm
             Dim en_swp As Boolean = CbSwp1.Enabled
             Dim chk_rps As Boolean = CbRps1.Checked
             Dim en_rps As Boolean = CbRps1.Enabled
-            Dim tb_counter As TextBox = TbCounter1
             Dim is_selected As Boolean = False
 
             ' If read is checked, then regardless of other check box states, read memory
@@ -428,8 +427,8 @@ Public Class MainForm
             ElseIf Not chk_read And chk_rps Then
             Else
                 ' Val reads an emptied counter box as 0.
-                Dim i As Integer = CInt(Val(tb_counter.Text)) + 1
-                tb_counter.Text = i
+                Dim i As Integer = CInt(Val(TbCounter1.Text)) + 1
+                TbCounter1.Text = i
             End If
 
         Else
@@ -602,7 +601,7 @@ Public Class MainForm
         End If
 
         ' COUNTERをリセット
-        TbCounter1.Text = CStr(0)
+        TbCounter1.Text = "0"
 
     End Sub
 

@@ -861,7 +861,7 @@ Public Class OperateSpd
                         Return False
                     End If
                     For ColIndex = 0 To 15
-                        CharData = CType(Lines(ColIndex), String)
+                        CharData = Lines(ColIndex)
                         If Not RegexChar.IsMatch(CharData) Then
                             MessageBox.Show(Messages.GetInfo(2018), Messages.GetInfo(2016), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Return False

@@ -55,10 +55,7 @@ Partial Public Class SubOc
         ' Validating writes every value into the SPD data, so the value to restore has to be
         ' captured before any edit, when the box gets focus.
         Dim tb As TextBox = DirectCast(sender, TextBox)
-        ' Since b is True, this acts as Select Case True: the first Case whose identity test holds
-        ' is the one that runs.
-        Dim b As Boolean = True
-        Select Case b
+        Select Case True
             Case tb Is TbTaa0
                 bfValTaa0 = tb.Text
             Case tb Is TbTaa1
