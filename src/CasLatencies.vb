@@ -12,7 +12,7 @@ Public Class CasLatencies
     Private LibConvert As LibConvert = New LibConvert()
 
     Private Sub CasLatencies_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If ProfileNo = 0 Then
+        If ProfileNo = LibCalc.PLAIN Then
             Text = MainForm.formText & MainForm.version & " CL SUPPORTED (Main Profile)"
         Else
             Text = MainForm.formText & MainForm.version & " CL SUPPORTED (Profile" & ProfileNo.ToString() & ")"
@@ -114,12 +114,12 @@ Public Class CasLatencies
         Dim SpdByteB23Idx As Integer
 
         Select Case ProfileNo
-            Case 0
+            Case LibCalc.PLAIN
                 SpdByteB20Idx = 20
                 SpdByteB21Idx = 21
                 SpdByteB22Idx = 22
                 SpdByteB23Idx = 23
-            Case 1
+            Case LibCalc.XMP_PRO1
                 SpdByteB20Idx = 397
                 SpdByteB21Idx = 398
                 SpdByteB22Idx = 399
@@ -385,11 +385,11 @@ Public Class CasLatencies
 
         ' A ProfileNo outside 0 to 2 keeps the default index 23.
         Select Case ProfileNo
-            Case 0
+            Case LibCalc.PLAIN
                 SpdByteIdx = 23
-            Case 1
+            Case LibCalc.XMP_PRO1
                 SpdByteIdx = 400
-            Case 2
+            Case LibCalc.XMP_PRO2
                 SpdByteIdx = 447
         End Select
 
