@@ -338,7 +338,7 @@ Partial Public Class SubOc
     ''' SPD timebases in nanoseconds. A value is the medium count × 0.125 plus the fine count ×
     ''' 0.001. For example, 110 medium units make 13.75 ns.
     ''' </summary>
-    Private Const MediumTimeBase As Decimal = 0.125D
-    Private Const FineTimeBase As Decimal = 0.001D
+    Private Const MTB As Decimal = 0.125D
+    Private Const FTB As Decimal = 0.001D
 
 End Class
