@@ -1,7 +1,6 @@
 ''' <summary>
-''' The values RunState.State takes. OperateSpd sets 3 after a protection read inside a run and 4
-''' on a verify mismatch, and MainForm sets its own constant 99 when the driver DLL is missing, so
-''' those three are fixed. None of them is 9, the value RunState starts with.
+''' The values RunState.State takes. MainForm also sets its own constant 99 when the driver DLL is
+''' missing, so DLL_NOT_ACTIVE is fixed. None of them is 9, the value RunState starts with.
 ''' </summary>
 Public Class LibRunState
     Public Const READY As Integer = 0
