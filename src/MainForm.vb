@@ -2073,7 +2073,7 @@ Public Class MainForm
 
         Next k
 
-        ' Only the Hex column is written for the CRC bytes. This runs while UpdateSpd has the
+        ' The CRC bytes' Hex, Bin and Asc columns are written here. This runs while UpdateSpd has the
         ' grids' CellValueChanged handlers detached, so these writes do not come back as user
         ' edits.
         If Not IsNothing(DetailEdit) Then
@@ -2082,6 +2082,12 @@ Public Class MainForm
                 DetailEdit.DgvBasic.Item("HexBasic", GetDgvRowIndex(127, "DgvBasic")).Value = HexSpdBuffer(127)
                 DetailEdit.DgvMod.Item("HexMod", GetDgvRowIndex(254, "DgvMod")).Value = HexSpdBuffer(254)
                 DetailEdit.DgvMod.Item("HexMod", GetDgvRowIndex(255, "DgvMod")).Value = HexSpdBuffer(255)
+                For Each byteNo As Integer In {126, 127}
+                    DetailEdit.DgvBasic.Item("BinBasic", GetDgvRowIndex(byteNo, "DgvBasic")).Value = LibConvert.Hex2Bin(HexSpdBuffer(byteNo))
+                    DetailEdit.DgvBasic.Item("AscBasic", GetDgvRowIndex(byteNo, "DgvBasic")).Value = LibConvert.Hex2Ascii(HexSpdBuffer(byteNo))
+                    DetailEdit.DgvMod.Item("BinMod", GetDgvRowIndex(byteNo + 128, "DgvMod")).Value = LibConvert.Hex2Bin(HexSpdBuffer(byteNo + 128))
+                    DetailEdit.DgvMod.Item("AscMod", GetDgvRowIndex(byteNo + 128, "DgvMod")).Value = LibConvert.Hex2Ascii(HexSpdBuffer(byteNo + 128))
+                Next
             End If
         End If
 

@@ -39,9 +39,11 @@ Public Class DetailEditTests
                     ' A new year code comes back into UpdateSpd through its box; the grids keep one edit handler.
                     Dim image = Module4()
                     image(323) = &H21
+                    image(100) = &H1 ' moves the CRC, whose Bin and Asc cells follow its Hex
                     Plug(image)
                     RunSteps(Main.CbRead1)
                     Assert.Equal("21", de.DgvInfo("HexInfo", 3).Value)
+                    Assert.Equal(New LibConvert().Hex2Bin(CStr(de.DgvBasic("HexBasic", 126).Value)), de.DgvBasic("BinBasic", 126).Value)
                     Dim key = GetType(DataGridView).GetField("CellValueChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
                     Dim events = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(de.DgvBasic), System.ComponentModel.EventHandlerList)
                     Assert.Equal(1, events(key).GetInvocationList().Length)
